@@ -187,7 +187,7 @@ Public Class frmAddBuying
 
 
     Private Sub dviewAddBuying_ItemClick(ByVal sender As Object, ByVal e As Resco.Controls.DetailView.ItemEventArgs) Handles dviewAddBuying.ItemClick
-        If dviewAddBuying.SelectedItem.ToString() = "itemDate" Then
+        If dviewAddBuying.SelectedItem.ToString() = "ItemDate" Then
             ItemDate.DroppedDown = True 'Datumsfeld aufklappen
         End If
     End Sub

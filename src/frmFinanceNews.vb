@@ -261,7 +261,7 @@ Public Class frmFinanceNews
         Dim lowerUrl As String = UrlString.ToLower()
         ' Links of any other scheme are not opened.
         If lowerUrl.StartsWith("http://") Or lowerUrl.StartsWith("https://") Then
-            Process.Start(UrlString, "")
+            Process.Start("xdg-open", """" & UrlString & """")
         End If
     End Sub
 

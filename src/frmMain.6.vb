@@ -6,6 +6,7 @@ Partial Public Class frmMain
     End Sub
 
     Sub UpdateButton(ByVal EnableOrDisable As String)
+        SetRefreshButton(EnableOrDisable = "Disable")
     End Sub
 
     ''' <summary>

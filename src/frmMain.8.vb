@@ -543,6 +543,10 @@ Partial Public Class frmMain
         Set_Timer()
 
     End Sub
+    Private Sub Context10min_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Context10min.Click
+        XML_Options_Set("UpdateInterval", "10min")
+        Set_Timer()
+    End Sub
     Private Sub Context30min_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Context30min.Click
         XML_Options_Set("UpdateInterval", "30min")
         Set_Timer()
@@ -650,6 +654,10 @@ Partial Public Class frmMain
         dviewMain.Visible = False
     End Sub
 
+    Private Sub itemUpdatedView_Clicked(ByVal sender As Object, ByVal e As Resco.Controls.DetailView.ItemEventArgs) Handles itemUpdatedView.Clicked
+        Start_Update()
+    End Sub
+
     Private Sub notifyMain_BalloonChanged(ByVal sender As System.Object, ByVal e As Microsoft.WindowsCE.Forms.BalloonChangedEventArgs) Handles notifyMain.BalloonChanged
         If e.Visible = False Then
 
@@ -727,6 +735,25 @@ Partial Public Class frmMain
 
             End Try
         Next
+    End Sub
+
+    Private Sub advListNotification_ButtonClick(ByVal sender As Object, ByVal e As Resco.Controls.AdvancedList.CellEventArgs) Handles advListNotification.ButtonClick
+        Select Case e.Cell.Name
+            Case "buttonDisable"
+                XML_Edit_Share(e.DataRow.StringData(1).ToString, "AlarmActive", "False")
+                e.DataRow.Delete()
+            Case "buttonExit"
+                advListNotification.Visible = False
+                Show_Notifications = True
+        End Select
+    End Sub
+
+    Private Sub advListNotification_CustomizeCell(ByVal sender As Object, ByVal e As Resco.Controls.AdvancedList.CustomizeCellEventArgs) Handles advListNotification.CustomizeCell
+        If e.Cell.Name = "itemLastTrade" OrElse e.Cell.Name = "itemThreshold" Then
+            Try : e.Data = Format(e.Data, "0.00")
+            Catch ex As Exception
+            End Try
+        End If
     End Sub
 #End Region
 

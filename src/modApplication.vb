@@ -16,7 +16,7 @@ Module modApplication
     Private Const SW_MINIMIZED = 6
 
     Public Declare Function SetSystemPowerState Lib "coredll.dll" Alias "SetSystemPowerState" (ByRef pwsSystemState As String, ByVal StateFlags As UInteger, ByVal Options As UInteger) As Object
-    Public Declare Function SetSystemPowerState Lib "coredll.dll" Alias "SetSystemPowerState" (ByRef psState As String, ByVal StateFlage As Integer, ByVal Options As Integer) As Integer
+    Public Declare Function SetSystemPowerState Lib "coredll.dll" Alias "SetSystemPowerState" (<MarshalAs(UnmanagedType.LPWStr)> ByRef psState As String, ByVal StateFlage As Integer, ByVal Options As Integer) As Integer
     Private Declare Function ShowWindow Lib "coredll.dll" (ByVal hWnd As IntPtr, ByVal nCmdShow As Integer) As Integer
 
     Public var_Static_BETA As String = ""
@@ -321,7 +321,7 @@ Module modApplication
         MessageBoxEx.Show(XML_Language_GetString("DB_Migrated", ""))
 
         Dim ButtonSelected As DialogResult
-        ButtonSelected = MessageBoxEx.Show(CType(CInt(XML_Language_GetString("DB_DeleteOld", "")), MessageBoxIcon), CBool(XML_Language_GetString("Yes", "")), CStr(XML_Language_GetString("No", "")), CType(XML_Language_GetString("Cancel", ""), Resco.Controls.MessageBox.MenuItem))
+        ButtonSelected = MessageBoxEx.Show(XML_Language_GetString("DB_DeleteOld", ""), MessageBoxButtons.YesNoCancel)
         Select Case ButtonSelected
 
             Case DialogResult.Yes

@@ -6,10 +6,10 @@ Imports System.Reflection
 Module modFunctions
 
     ''' <summary>
-    ''' Folder of the running assembly, taken from its CodeBase and without a trailing separator.
+    ''' Folder of the running assembly, taken from its local path and without a trailing separator.
     ''' </summary>
     Public Function Application_InstallationPath() As String
-        Application_InstallationPath = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase)
+        Application_InstallationPath = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
     End Function
 
     Public Function Application_Version(ByVal VersionString As String) As String
