@@ -26,7 +26,7 @@ Public Class WebUpdateClass
             doc.Load(var_Application_Fullpath_ActiveList)
             For Each node As XmlNode In doc.DocumentElement.ChildNodes
                 If node.Name = "Share" Then
-                    Dim Symbol As String = node.Attributes.Item("Symbol").Value
+                    Dim Symbol As String = node.Attributes.ItemOf("Symbol").Value
                     If UCase(Symbol) = "INDU" Then Symbol = "^DJI"
                     Symbols.Add(Symbol)
                 End If

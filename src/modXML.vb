@@ -190,7 +190,7 @@ Module modXML
                 ' The stored attribute is compared with the upper-cased input, so a symbol stored
                 ' in lower case is never found. The result is the text "True" or "False", not a
                 ' Boolean.
-                If node.Attributes.Item("Symbol").Value = UCase(Symbol) Then
+                If node.Attributes.ItemOf("Symbol").Value = UCase(Symbol) Then
                     gefunden = True
                     Exit For
                 End If
@@ -453,11 +453,11 @@ Module modXML
             For Each subnode As XmlNode In share.ChildNodes
                 ' Every child of the share must carry a Type attribute, otherwise .Value throws,
                 ' the outer Catch shows the message and the file is not saved.
-                Select Case subnode.Attributes.Item("Type").Value
+                Select Case subnode.Attributes.ItemOf("Type").Value
                     Case "Buy"
                         Try
-                            Quality = Quality + Convert.ToInt32(subnode.Attributes.Item("Quantity").Value)
-                            Sum = Sum + (Convert.ToInt32(subnode.Attributes.Item("Quantity").Value, provider) * Convert.ToDecimal(subnode.Attributes.Item("Price").Value, provider))
+                            Quality = Quality + Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value)
+                            Sum = Sum + (Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value, provider) * Convert.ToDecimal(subnode.Attributes.ItemOf("Price").Value, provider))
                         Catch ex As Exception
                             MessageBoxEx.Show(ex.Message)
                         End Try
@@ -465,8 +465,8 @@ Module modXML
                         Try
                             ' A sell whose Quantity or Price cannot be parsed is skipped without
                             ' any message, unlike a buy.
-                            Quality = Quality - Convert.ToInt32(subnode.Attributes.Item("Quantity").Value)
-                            Sum = Sum - (Convert.ToInt32(subnode.Attributes.Item("Quantity").Value, provider) * Convert.ToDecimal(subnode.Attributes.Item("Price").Value, provider))
+                            Quality = Quality - Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value)
+                            Sum = Sum - (Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value, provider) * Convert.ToDecimal(subnode.Attributes.ItemOf("Price").Value, provider))
                         Catch ex As Exception
                         End Try
                 End Select
@@ -491,13 +491,13 @@ Module modXML
                 While share.HasChildNodes
                     share.RemoveChild(share.LastChild)
                 End While
-                share.Attributes.Item("AvgPrice").Value = ""
-                share.Attributes.Item("OverallQuantity").Value = ""
+                share.Attributes.ItemOf("AvgPrice").Value = ""
+                share.Attributes.ItemOf("OverallQuantity").Value = ""
             Else
-                share.Attributes.Item("AvgPrice").Value = indexup
+                share.Attributes.ItemOf("AvgPrice").Value = indexup
                 ' The Integer is written as its plain digits, which XML_GetOverallQuantity reads
                 ' back.
-                share.Attributes.Item("OverallQuantity").Value = Quality
+                share.Attributes.ItemOf("OverallQuantity").Value = Quality
             End If
 
             doc.Save(Application_AppDataPath() + "\" + Filename)
@@ -525,7 +525,7 @@ Module modXML
             For Each node As XmlNode In root.ChildNodes
                 ' Every child of the root must carry a Symbol attribute, otherwise .Value throws
                 ' and nothing is saved.
-                If node.Attributes.Item("Symbol").Value = Symbol Then
+                If node.Attributes.ItemOf("Symbol").Value = Symbol Then
                     For Each attr As XmlAttribute In node.Attributes
                         If attr.Name = Item Then
                             attr.InnerText = Value
@@ -567,7 +567,7 @@ Module modXML
                 gefunden = False
                 If node.Name = "Share" Then
                     'Hack for COMDIRECT to avoid identification problems between INDU and Dow Jones
-                    If UCase(Convert.ToString(node.Attributes.Item("Symbol").Value)) = "INDU" Then
+                    If UCase(Convert.ToString(node.Attributes.ItemOf("Symbol").Value)) = "INDU" Then
                         ' INDU is filled from the "^DJI" row, which uses the "^" layout, so only
                         ' attributes that every share has are written to it.
                         For intCounter = 0 To internetdata.Length - 1
@@ -583,7 +583,7 @@ Module modXML
                         For intCounter2 = 0 To internetdata.Length - 1
                             ' Symbols are matched without regard to case. Field 0 of each
                             ' internetdata row holds the symbol.
-                            If UCase((Convert.ToString(node.Attributes.Item("Symbol").Value))).Equals(UCase(internetdata(intCounter2)(0))) Then
+                            If UCase((Convert.ToString(node.Attributes.ItemOf("Symbol").Value))).Equals(UCase(internetdata(intCounter2)(0))) Then
                                 Counter = intCounter2
                                 gefunden = True
                                 Exit For
@@ -599,23 +599,23 @@ Module modXML
                             ' are 1 LastTrade, 2 Change, 3 PreviousClose, 4 Open, 5 DaysRange and
                             ' 6 YearRange. Other rows carry fields 1 to 10 as mapped below.
                             If internetdata((Counter))(0).Contains("^") Then
-                                node.Attributes.Item("LastTrade").Value = internetdata((Counter))(1)
-                                node.Attributes.Item("PreviousClose").Value = internetdata((Counter))(3)
-                                node.Attributes.Item("Open").Value = internetdata((Counter))(4)
-                                node.Attributes.Item("DaysRange").Value = internetdata((Counter))(5)
-                                node.Attributes.Item("YearRange").Value = internetdata((Counter))(6)
-                                node.Attributes.Item("Change").Value = internetdata((Counter))(2)
+                                node.Attributes.ItemOf("LastTrade").Value = internetdata((Counter))(1)
+                                node.Attributes.ItemOf("PreviousClose").Value = internetdata((Counter))(3)
+                                node.Attributes.ItemOf("Open").Value = internetdata((Counter))(4)
+                                node.Attributes.ItemOf("DaysRange").Value = internetdata((Counter))(5)
+                                node.Attributes.ItemOf("YearRange").Value = internetdata((Counter))(6)
+                                node.Attributes.ItemOf("Change").Value = internetdata((Counter))(2)
                             Else
-                                node.Attributes.Item("LastTrade").Value = internetdata((Counter))(1)
-                                node.Attributes.Item("PreviousClose").Value = internetdata((Counter))(2)
-                                node.Attributes.Item("Open").Value = internetdata((Counter))(3)
-                                node.Attributes.Item("Bid").Value = internetdata((Counter))(4)
-                                node.Attributes.Item("Ask").Value = internetdata((Counter))(5)
-                                node.Attributes.Item("DaysRange").Value = internetdata((Counter))(6)
-                                node.Attributes.Item("YearRange").Value = internetdata((Counter))(7)
-                                node.Attributes.Item("Volume").Value = internetdata((Counter))(8)
-                                node.Attributes.Item("OneYearTarget").Value = internetdata((Counter))(9)
-                                node.Attributes.Item("Change").Value = internetdata((Counter))(10)
+                                node.Attributes.ItemOf("LastTrade").Value = internetdata((Counter))(1)
+                                node.Attributes.ItemOf("PreviousClose").Value = internetdata((Counter))(2)
+                                node.Attributes.ItemOf("Open").Value = internetdata((Counter))(3)
+                                node.Attributes.ItemOf("Bid").Value = internetdata((Counter))(4)
+                                node.Attributes.ItemOf("Ask").Value = internetdata((Counter))(5)
+                                node.Attributes.ItemOf("DaysRange").Value = internetdata((Counter))(6)
+                                node.Attributes.ItemOf("YearRange").Value = internetdata((Counter))(7)
+                                node.Attributes.ItemOf("Volume").Value = internetdata((Counter))(8)
+                                node.Attributes.ItemOf("OneYearTarget").Value = internetdata((Counter))(9)
+                                node.Attributes.ItemOf("Change").Value = internetdata((Counter))(10)
                             End If
                         End If
                     End If
@@ -646,7 +646,7 @@ Module modXML
             Try
                 ' An empty OverallQuantity, as set for a new or fully sold share, cannot convert
                 ' to Integer and yields 0. A missing share or file also ends in 0.
-                Quality = share.Attributes.Item("OverallQuantity").Value
+                Quality = share.Attributes.ItemOf("OverallQuantity").Value
             Catch Ex As Exception
                 Quality = 0
             End Try
