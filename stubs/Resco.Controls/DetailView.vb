@@ -183,6 +183,7 @@ Namespace Resco.Controls.DetailView
         Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
             SuspendLayout()
             Dim y As Integer = AutoScrollPosition.Y, i As Integer = 0
+            Dim avail As Integer = Math.Min(ClientSize.Width, Width - SystemInformation.VerticalScrollBarWidth - 2)
             While i < Items.Count
                 Dim j As Integer = i + 1
                 While j < Items.Count AndAlso Not Items(j).NewLine
@@ -193,10 +194,11 @@ Namespace Resco.Controls.DetailView
                     If Items(k).ItemWidth > 0 Then fixedW += Items(k).ItemWidth Else flex += 1
                     lineH = Math.Max(lineH, Items(k).LabelRow + Items(k).Height)
                 Next
-                Dim flexW As Integer = If(flex > 0, Math.Max(20, (ClientSize.Width - fixedW) \ flex), 0)
+                Dim flexW As Integer = If(flex > 0, Math.Max(20, (avail - fixedW) \ flex), 0)
+                Dim fit As Double = If(flex = 0 AndAlso fixedW > avail, avail / fixedW, 1)
                 Dim x As Integer = AutoScrollPosition.X
                 For k As Integer = i To j - 1
-                    Dim w As Integer = If(Items(k).ItemWidth > 0, Items(k).ItemWidth, flexW)
+                    Dim w As Integer = If(Items(k).ItemWidth > 0, CInt(Items(k).ItemWidth * fit), flexW)
                     Items(k).Place(x, y, w)
                     x += w
                 Next

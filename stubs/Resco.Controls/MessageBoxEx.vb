@@ -17,21 +17,24 @@ Namespace Resco.Controls.MessageBox
         Public Shared Function ShowList(ByVal text As String, ByVal showCancel As Boolean, ByVal cancelText As String, ByVal ParamArray items() As String) As Integer?
             Dim chosen As Integer = -1
             Using f As New Form With {.FormBorderStyle = FormBorderStyle.FixedDialog, .StartPosition = FormStartPosition.CenterScreen,
-                                      .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink, .MinimizeBox = False, .MaximizeBox = False, .ShowInTaskbar = False}
-                Dim panel As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True, .Padding = New Padding(8)}
-                panel.Controls.Add(New Label With {.Text = text, .AutoSize = True, .MaximumSize = New Size(220, 0)})
+                                      .MinimizeBox = False, .MaximizeBox = False, .ShowInTaskbar = False}
+                Dim lbl As New Label With {.Text = text, .Location = New Point(8, 8), .Width = 220}
+                lbl.Height = TextRenderer.MeasureText(text, lbl.Font, New Size(220, 0), TextFormatFlags.WordBreak).Height + 4
+                f.Controls.Add(lbl)
                 Dim entries As New List(Of String)(items)
                 If showCancel Then entries.Add(cancelText)
+                Dim y As Integer = lbl.Bottom + 8
                 For i As Integer = 0 To entries.Count - 1
-                    Dim b As New Button With {.Text = entries(i), .Width = 220, .Height = 30, .Tag = If(i < items.Length, i, -1)}
+                    Dim b As New Button With {.Text = entries(i), .Bounds = New Rectangle(8, y, 220, 30), .Tag = If(i < items.Length, i, -1)}
                     AddHandler b.Click, Sub(s, e)
                                             chosen = CInt(CType(s, Button).Tag)
                                             f.Close()
                                         End Sub
-                    panel.Controls.Add(b)
+                    f.Controls.Add(b)
                     If i = items.Length Then f.CancelButton = b
+                    y += 36
                 Next
-                f.Controls.Add(panel)
+                f.ClientSize = New Size(236, y + 4)
                 f.ShowDialog()
             End Using
             Return If(chosen >= 0, chosen, New Integer?)

@@ -111,7 +111,11 @@ Public Module T
             b = buttons.LastOrDefault() : note = " (unanswered)"
         End If
         If b Is Nothing Then Return
-        Dialogs.Add(DialogText(f) & note)
+        Try
+            Dialogs.Add(DialogText(f) & note)
+        Catch ex As Exception
+            Dialogs.Add(ex.Message)
+        End Try
         _dialogSince = Date.MaxValue
         b.PerformClick()
     End Sub
@@ -160,7 +164,7 @@ Public Module T
     End Sub
 
     ' The program's own start: the default frmMain shown, its Load runs Application_Load.
-    Private Sub StartProgram()
+    Public Sub StartProgram()
         M.Show()
         Wait(Function() Not M.timerStart.Enabled, "start")
         Pump()
@@ -224,6 +228,12 @@ Public Module T
 
     ' A tap (mouse down and up) on that cell.
     Public Sub Tap(ByVal l As AdvancedList, ByVal index As Integer, Optional ByVal cell As String = Nothing)
+        If index >= 0 Then
+            Dim h As Func(Of Integer, Integer) = Function(i) l.Templates(If(l.DataRows(i) Is l.SelectedRow, l.DataRows(i).SelectedTemplateIndex, l.DataRows(i).TemplateIndex)).Height
+            Dim top As Integer = Enumerable.Range(0, index).Sum(h)
+            Dim area As Integer = l.ClientSize.Height - If(l.ShowHeader, l.Templates(l.HeaderRow.TemplateIndex).Height, 0) - If(l.ShowFooter, l.Templates(l.FooterRow.TemplateIndex).Height, 0)
+            If top < l.ScrollPos OrElse top + h(index) > l.ScrollPos + area Then l.ScrollPos = top
+        End If
         Dim p As Point = CellPoint(l, index, cell)
         Raise(l, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0))
         Raise(l, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0))
