@@ -41,7 +41,13 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    ''' <summary>
+    ''' Closing the window asks as the Exit button does; the close that Application.Exit makes
+    ''' passes.
+    ''' </summary>
+    Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
+        e.Cancel = True
         Application_Close()
     End Sub
 
