@@ -179,7 +179,7 @@ Public Class frmAddBuying
 
             Catch ex As Exception
             End Try
-            _doc.Save(_passedList)
+            _doc.Save(Application_AppDataPath() & "\" & _passedList)
         Catch Ex As Exception
             Resco.Controls.MessageBox.MessageBoxEx.Show(Ex.Message)
         End Try

@@ -78,6 +78,14 @@ Public Class JobTests
                 Wait(Function() RowOf("AAPL") >= 0, "AAPL row")
                 Assert.Equal("AAPL", Share("AAPL").GetAttribute("CustomName"))
                 Assert.False(IsOpen(Of frmAddShare)())
+                M.ContextBuySell.PerformClick()
+                f = Open(Of frmAddShare)()
+                Fill(f.itemSymbol, "nesn.vx")
+                Fill(f.itemCustomName, "Nestle")
+                Click(f.itemBuy)
+                f.menuAddShare_OK.PerformClick()
+                Assert.Equal("NESN.VX", Open(Of frmAddBuying)().PassedSymbol.ToUpper())
+                Assert.Equal("Nestle", Share("NESN.VX").GetAttribute("CustomName"))
             End Sub)
     End Sub
 
@@ -408,21 +416,14 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    <Fact(Skip:="crashes the test host until the Exit recursion noted in /tmp/test-findings.md is fixed")>
+    <Fact>
     Public Sub Job21_Exit()
         Run(Sub()
                 Assert.Equal("Error", XML_Options_Get("UpdateInterval"))
-                Dim exited As Boolean = False
-                Dim h As EventHandler = Sub() exited = True
-                AddHandler Application.ApplicationExit, h
-                Try
-                    Tap(M.advlistMain, -2, "ExitButton")
-                    Pump()
-                    Assert.Empty(Dialogs)
-                    Assert.True(exited OrElse M.IsDisposed OrElse Not M.Visible)
-                Finally
-                    RemoveHandler Application.ApplicationExit, h
-                End Try
+                Tap(M.advlistMain, -2, "ExitButton")
+                Pump()
+                Assert.Empty(Dialogs)
+                Assert.True(M.IsDisposed OrElse Not M.Visible)
             End Sub)
     End Sub
 
