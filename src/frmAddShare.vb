@@ -53,7 +53,7 @@ Public Class frmAddShare
 
             Dim AddBuyingtransaction As New frmAddBuying
             AddBuyingtransaction.PassedList = itemList.Text
-            AddBuyingtransaction.PassedSymbol = itemSymbol.Text
+            AddBuyingtransaction.PassedSymbol = UCase(itemSymbol.Text)
             AddBuyingtransaction.Show()
 
         Else

@@ -67,7 +67,7 @@ Public Class frmFinanceNews
         xmlDoc.XmlResolver = Nothing
 
         ' Once news.xml exists it is loaded whatever feedURL is passed, so a new download happens
-        ' only after refresh or close deletes the file.
+        ' only after refresh or the form's closing deletes the file.
         fileName = Application_InstallationPath() & "\news.xml"
         If File.Exists(fileName) Then
             xmlDoc.Load(fileName)
@@ -245,7 +245,7 @@ Public Class frmFinanceNews
         End Try
     End Sub
 
-    Private Sub FormClose()
+    Private Sub FormClose() Handles Me.FormClosed
         Dim filename As String
         filename = Application_InstallationPath() & "\news.xml"
         ' Deleting the cache makes the next opening of the form download a fresh feed.

@@ -130,10 +130,8 @@ Module modApplication
 
         Else
 
-            ' Set_Timer runs before the timer is enabled again, so anything it sets is in place
-            ' when the timer restarts.
+            ' Set_Timer switches the timer on for a timed interval and leaves it off for manual.
             Call frmMain.Set_Timer()
-            timerRefresh.Enabled = True
 
         End If
 

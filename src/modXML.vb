@@ -68,7 +68,7 @@ Module modXML
 
         'For each node in nodes search for symbol and put it into the right place
         For Each node As XmlNode In root.ChildNodes
-            If node.Name = "Share" And node.OuterXml.Contains(Symbol) Then
+            If node.Name = "Share" AndAlso node.Attributes.ItemOf("Symbol").Value = Symbol Then
                 'if it shall move up just insert it as before in previous siebling
                 If UpOrDown = "Up" Then
                     node.ParentNode.InsertBefore(node, node.PreviousSibling)

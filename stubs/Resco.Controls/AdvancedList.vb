@@ -170,7 +170,8 @@ Namespace Resco.Controls.AdvancedList
             End Get
         End Property
 
-        ' -1: nothing selected. The selected row is scrolled into view.
+        ' -1: nothing selected. The selected row is scrolled into view and becomes the current row
+        ' of the form's BindingContext for this source, which a DetailView bound to it shows.
         Public Property ActiveRowIndex As Integer
             Get
                 Return _active
@@ -178,6 +179,8 @@ Namespace Resco.Controls.AdvancedList
             Set(ByVal value As Integer)
                 _active = If(value >= 0 AndAlso value < DataRows.Count, value, -1)
                 If _active < 0 Then Redraw() : Return
+                Dim cm As CurrencyManager = If(TypeOf _source Is DataTable AndAlso BindingContext IsNot Nothing, TryCast(BindingContext(_source), CurrencyManager), Nothing)
+                If cm IsNot Nothing AndAlso _active < cm.Count Then cm.Position = _active
                 Dim area As Rectangle = RowsArea()
                 Dim y As Integer = area.Top - _scroll + DataRows.Take(_active).Sum(Function(r) RowHeight(r, True))
                 ScrollPos = _scroll + Math.Min(Math.Max(0, y + RowHeight(SelectedRow, True) - area.Bottom), y - area.Top)

@@ -148,19 +148,6 @@ Namespace Resco.Controls.DetailView
             Bind()
         End Sub
 
-        Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
-            MyBase.OnVisibleChanged(e)
-            If Not Visible OrElse _cm Is Nothing OrElse Parent Is Nothing Then Return
-            ' A list control beside this view bound to the same table gives the selected row.
-            For Each c As Object In Parent.Controls
-                Try
-                    If c IsNot Me AndAlso c.DataSource Is _source AndAlso c.ActiveRowIndex >= 0 AndAlso c.ActiveRowIndex < _cm.Count Then _cm.Position = c.ActiveRowIndex
-                Catch ex As MissingMemberException
-                End Try
-            Next
-            ShowCurrent(Me, e)
-        End Sub
-
         Protected Overrides Sub OnBackColorChanged(ByVal e As EventArgs)
             MyBase.OnBackColorChanged(e)
             For Each it As Item In Items

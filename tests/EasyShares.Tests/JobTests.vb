@@ -64,6 +64,10 @@ Public Class JobTests
                     Assert.Equal(i, Array.FindIndex(items, Function(x) x.Checked))
                     Assert.Equal(1, items.Count(Function(x) x.Checked))
                 Next
+                Tap(M.advlistMain, -2, "RefreshButton")
+                Wait(Function() Not threadisRunning, "refresh")
+                Pump(200)
+                Assert.False(timerRefresh.Enabled)
             End Sub)
     End Sub
 
@@ -82,9 +86,11 @@ Public Class JobTests
                 f = Open(Of frmAddShare)()
                 Fill(f.itemSymbol, "nesn.vx")
                 Fill(f.itemCustomName, "Nestle")
+                Fill(f.itemCurrency, "CHF")
                 Click(f.itemBuy)
                 f.menuAddShare_OK.PerformClick()
-                Assert.Equal("NESN.VX", Open(Of frmAddBuying)().PassedSymbol.ToUpper())
+                Dim b As frmAddBuying = Open(Of frmAddBuying)()
+                Assert.Equal({"0", "*" & Lang("Share_Price") & " (CHF)"}, {b.itemStock.Text, b.itemPrice.Label})
                 Assert.Equal("Nestle", Share("NESN.VX").GetAttribute("CustomName"))
             End Sub)
     End Sub
@@ -180,6 +186,14 @@ Public Class JobTests
                 Assert.Equal(Lang("News_NotAvailable"), f.labDownloading.Text)
                 f.mnuNews.PerformClick()
                 Assert.False(IsOpen(Of frmFinanceNews)())
+                More("MSFT", 2)
+                f = Open(Of frmFinanceNews)()
+                Wait(Function() f.advListNews.DataRows.Count = 1, "MSFT headlines")
+                f.Close()
+                More("^SSMI", 2)
+                f = Open(Of frmFinanceNews)()
+                Wait(Function() f.advListNews.DataRows.Count = 1, "^SSMI headlines")
+                Assert.Equal("Swiss stocks close higher", f.advListNews.DataRows(0)(0))
             End Sub)
     End Sub
 
@@ -308,6 +322,11 @@ Public Class JobTests
                 Assert.Equal(1, M.advlistMain.ActiveRowIndex)
                 More("MSFT", 9)
                 Assert.Equal({"^SSMI", "YHOO", "MSFT"}, Shares().Select(Function(s) s.GetAttribute("Symbol")).ToArray())
+                XML_Add_Share("MS", "Morgan Stanley", "", "", "", "Example.xml", "")
+                M.Application_LoadDB()
+                More("MS", 8)
+                Assert.Equal({"^SSMI", "YHOO", "MS", "MSFT"}, Shares().Select(Function(s) s.GetAttribute("Symbol")).ToArray())
+                Assert.Equal({"^SSMI", "YHOO", "MS", "MSFT"}, M.advlistMain.DataRows.Select(Function(r) CStr(r("Symbol"))).ToArray())
             End Sub)
     End Sub
 
@@ -371,6 +390,7 @@ Public Class JobTests
                 M.ContextOptions.PerformClick()
                 Dim f As frmOptions = Open(Of frmOptions)()
                 Assert.Equal("english.lang", f.itemLanguage.Text)
+                Assert.Equal("Language", f.itemLanguage.Label)
                 Click(f.itemAutoUpdate)
                 Assert.Contains(Lang("Option_Invert_Colors_Help"), Answering(Sub() Click(f.itemInvertColors), "OK"))
                 Assert.Contains(Lang("Gain_Statusbar_Help"), Answering(Sub() Click(f.itemGainStatusbar), "OK"))
