@@ -135,7 +135,7 @@ Public Class frmAddShare
     End Sub
 
 
-    Private Sub InputPanelAddShare_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub InputPanelAddShare_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles InputPanelAdd.EnabledChanged
         Me.SuspendLayout()
 
         If InputPanelAdd.Enabled Then

@@ -112,8 +112,9 @@ Public Class frmAlarm
 
         Try
             ' Runs only when both fields hold numbers, because an empty or invalid field throws
-            ' and the catch skips the check. Equal values pass; only low above high is rejected.
-            If Convert.ToDecimal(itemAlarmLow.Text) > Convert.ToDecimal(ItemAlarmHigh.Text) Then
+            ' and the catch skips the check. The values are read as they are saved below, a comma
+            ' being the decimal point. Equal values pass; only low above high is rejected.
+            If Convert.ToDecimal(Replace(itemAlarmLow.Text, ",", "."), modApplication.provider) > Convert.ToDecimal(Replace(ItemAlarmHigh.Text, ",", "."), modApplication.provider) Then
                 Resco.Controls.MessageBox.MessageBoxEx.Show(XML_Language_GetString("Share_Alarm_HighLow_Error"))
                 ItemAlarmHigh.SetFocus()
                 Exit Sub
@@ -125,7 +126,7 @@ Public Class frmAlarm
         Try
             ' Same rule for the gain pair: the loss limit may not exceed the gain limit, and the
             ' check is skipped if either field is empty.
-            If Convert.ToDecimal(itemGainLow.Text) > Convert.ToDecimal(itemGainHigh.Text) Then
+            If Convert.ToDecimal(Replace(itemGainLow.Text, ",", "."), modApplication.provider) > Convert.ToDecimal(Replace(itemGainHigh.Text, ",", "."), modApplication.provider) Then
                 Resco.Controls.MessageBox.MessageBoxEx.Show(XML_Language_GetString("Share_Alarm_HighLow_Error"))
                 itemGainHigh.SetFocus()
                 Exit Sub

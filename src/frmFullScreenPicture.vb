@@ -48,9 +48,9 @@ Public Class frmFullScreenPicture
         End Try
 
         ' The value must lie within the trackBar's Minimum..Maximum range or the assignment
-        ' throws. If it differs from the current value, ValueChanged fires and sets Zoom to value
-        ' * 0.2.
-        trackBar.Value = Convert.ToInt32(decimalvalue)
+        ' throws, so a fitting zoom above the slider's top step takes that top step. If it differs
+        ' from the current value, ValueChanged fires and sets Zoom to value * 0.2.
+        trackBar.Value = Math.Min(trackBar.Maximum, Convert.ToInt32(decimalvalue))
 
         ' set the focus on the trackbar
         trackBar.Focus()

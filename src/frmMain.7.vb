@@ -52,7 +52,7 @@ Partial Public Class frmMain
             Case "PreviousCloseValue"
                 Try
                     e.Data = Convert.ToDecimal(e.Data, modApplication.provider)
-                    If InStr(e.Data, ",") = -1 Then
+                    If InStr(e.Data, ",") > 0 Then
                         convert_to_comma = True
                     End If
                 Catch ex As Exception
@@ -330,7 +330,7 @@ Partial Public Class frmMain
                 Try
                     ' Each limit has its own Try, so an empty or unreadable AlarmHigh skips only
                     ' this alert and the other checks still run.
-                    If Convert.ToDecimal(e.DataRow.Item("LastTrade")) > Convert.ToDecimal(e.DataRow.Item("AlarmHigh")) Then
+                    If Convert.ToDecimal(e.DataRow.Item("LastTrade"), modApplication.provider) > Convert.ToDecimal(e.DataRow.Item("AlarmHigh"), modApplication.provider) Then
 
                         ' Six cells: name, symbol, limit label, limit, value label, current value.
                         Dim Notification_Row As New Resco.Controls.AdvancedList.Row(6)
@@ -348,7 +348,7 @@ Partial Public Class frmMain
                 End Try
 
                 Try
-                    If Convert.ToDecimal(e.DataRow.Item("LastTrade")) < Convert.ToDecimal(e.DataRow.Item("AlarmLow")) Then
+                    If Convert.ToDecimal(e.DataRow.Item("LastTrade"), modApplication.provider) < Convert.ToDecimal(e.DataRow.Item("AlarmLow"), modApplication.provider) Then
                         Dim Notification_Row As New Resco.Controls.AdvancedList.Row(6)
                         Notification_Row.Item(0) = e.DataRow.Item("CustomName")
                         Notification_Row.Item(1) = e.DataRow.Item("Symbol")
@@ -374,7 +374,7 @@ Partial Public Class frmMain
                         Notification_Row.Item(2) = string_AlarmGainLowLabel
                         Notification_Row.Item(3) = Convert.ToDecimal(e.DataRow.Item("AlarmGainLow"), modApplication.provider)
                         Notification_Row.Item(4) = string_Gain
-                        Notification_Row.Item(5) = Convert.ToDecimal(Convert.ToString(gain), modApplication.provider)
+                        Notification_Row.Item(5) = Convert.ToDecimal(Convert.ToString(gain, modApplication.provider), modApplication.provider)
                         modApplication.Notification_Array.Add(Notification_Row)
                     End If
 
@@ -383,14 +383,14 @@ Partial Public Class frmMain
                 End Try
 
                 Try
-                    If gain > Convert.ToDecimal(e.DataRow.Item("AlarmGainHigh")) Then
+                    If gain > Convert.ToDecimal(e.DataRow.Item("AlarmGainHigh"), modApplication.provider) Then
                         Dim Notification_Row As New Resco.Controls.AdvancedList.Row(6)
                         Notification_Row.Item(0) = e.DataRow.Item("CustomName")
                         Notification_Row.Item(1) = e.DataRow.Item("Symbol")
                         Notification_Row.Item(2) = string_AlarmGainHighLabel
                         Notification_Row.Item(3) = Convert.ToDecimal(e.DataRow.Item("AlarmGainHigh"), modApplication.provider)
                         Notification_Row.Item(4) = string_Gain
-                        Notification_Row.Item(5) = Convert.ToDecimal(Convert.ToString(gain), modApplication.provider)
+                        Notification_Row.Item(5) = Convert.ToDecimal(Convert.ToString(gain, modApplication.provider), modApplication.provider)
 
                         modApplication.Notification_Array.Add(Notification_Row)
                     End If

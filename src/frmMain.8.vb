@@ -16,6 +16,8 @@ Partial Public Class frmMain
     ''' item. Intervals are in milliseconds, e.g. 1800000 ms = 30 minutes and 7200000 ms = 2 hours.
     ''' </summary>
     Public Sub Set_Timer()
+        ' Each timed case attaches the Tick handler again, so the one from the last call goes first.
+        RemoveHandler timerRefresh.Tick, AddressOf timerRefresh_Tick
         Select Case XML_Options_Get("UpdateInterval")
             Case "10sec"
                 PowerPolicyNotify(3, -1)
@@ -351,7 +353,8 @@ Partial Public Class frmMain
             advListNotification.Visible = True
             Me.BringToFront()
 
-            notifyMain.Dispose()
+            RemoveHandler notify.BalloonChanged, AddressOf notifyChanged
+            notify.Dispose()
 
         End If
     End Sub

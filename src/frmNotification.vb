@@ -1,6 +1,6 @@
 Public Class frmNotification
 
-    Private Sub frmNotification_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmNotification_Closing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
         FormClose()
     End Sub
 
@@ -46,7 +46,7 @@ Public Class frmNotification
     End Sub
 
     Private Sub FormClose()
-        ' Both the menu and Closing end here, so leaving the screen always re-enables
+        ' Both the menu and Closed end here, so leaving the screen always re-enables
         ' notifications.
         Show_Notifications = True
         advListNotification.DataRows.Clear()

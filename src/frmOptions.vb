@@ -111,16 +111,16 @@ Public Class frmOptions
             ' below.
             itemLanguage.Add(tmpLang.Name)
 
-            If XML_Options_Get("Language") = tmpLang.Name Then
+            If XML_Options_Get("Language") = tmpLang.Name OrElse tmpInt = 0 Then
                 ' tmpInt is the index of the item just added, e.g. the third file gets index 2, so
-                ' this must follow Add.
+                ' this must follow Add. The first file stays selected when no file matches.
                 itemLanguage.SelectedIndex = tmpInt
             End If
 
             tmpInt = tmpInt + 1
         Next
 
-        ' Same precondition as on save: a matching language file must have been selected above.
+        ' A language file is selected above whenever the folder holds one.
         itemCredit.Text = XML_Language_GetString("TranslatedBy", itemLanguage.SelectedItem.ToString)
     End Sub
 

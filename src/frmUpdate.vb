@@ -39,9 +39,10 @@ Public Class frmUpdate
            V = GetVersionNumber_v2()
 
            Index1 = InStr(V, "String:", CompareMethod.Text)
-           Index2 = InStr(V, "</p>", CompareMethod.Text)
+           Index2 = InStr(Index1 + 1, V, "</p>", CompareMethod.Text)
 
-           ' InStr returns 0 when a marker is missing, and Nothing for an Integer is also 0.
+           ' "</p>" is looked for after the marker. InStr returns 0 when a marker is missing, and
+           ' Nothing for an Integer is also 0.
            If Index1 = Nothing Or Index2 = Nothing Then
                Resco.Controls.MessageBox.MessageBoxEx.Show(XML_Language_GetString("Version_Failed", ""))
            Else
@@ -90,26 +91,26 @@ Public Class frmUpdate
                ' Compare versions
                If optBetaVersion.CheckState = CheckState.Checked Then
                    ' Only the build numbers are compared. The version strings are for display
-                   ' only.
+                   ' only; a missing field shows as empty, and its build as 0.
                    If VersionBeta > VersionInstalled Then
-                       itemVersionAvailable.Text = VersionString(3) + " Build " + VersionString(4)
+                       itemVersionAvailable.Text = VersionBetaString + " Build " + CStr(VersionBeta)
                        itemUpdateResult.Text = XML_Language_GetString("Version_New", "")
                        imgButtonOK.Visible = False
                        imgButtonWarning.Visible = True
                    Else
-                       itemVersionAvailable.Text = VersionString(3) + " Build " + VersionString(4)
+                       itemVersionAvailable.Text = VersionBetaString + " Build " + CStr(VersionBeta)
                        itemUpdateResult.Text = XML_Language_GetString("Version_UpToDate", "")
                        imgButtonWarning.Visible = False
                        imgButtonOK.Visible = True
                    End If
                Else
                    If VersionStable > VersionInstalled Then
-                       itemVersionAvailable.Text = VersionString(0) + " Build " + VersionString(1)
+                       itemVersionAvailable.Text = VersionStableString + " Build " + CStr(VersionStable)
                        itemUpdateResult.Text = XML_Language_GetString("Version_New", "")
                        imgButtonOK.Visible = False
                        imgButtonWarning.Visible = True
                    Else
-                       itemVersionAvailable.Text = VersionString(0) + " Build " + VersionString(1)
+                       itemVersionAvailable.Text = VersionStableString + " Build " + CStr(VersionStable)
                        itemUpdateResult.Text = XML_Language_GetString("Version_UpToDate", "")
                        imgButtonWarning.Visible = False
                        imgButtonOK.Visible = True

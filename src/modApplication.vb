@@ -561,6 +561,8 @@ Module modApplication
 
                 ' Wenn schon wieder kleiner 1kb dann aufgeben
                 If l < 1000 Then
+                    WebResponseAlt.Close()
+                    webresponse.Close()
                     Resco.Controls.MessageBox.MessageBoxEx.Show(XML_Language_GetString("Charts_NotAvailable", ""))
                     aFile.Close()
                     Exit Sub

@@ -138,8 +138,8 @@ Module modXML
         ' "Error" when the option is missing, matches by symbol only.
         If ShowCustomName = "True" Then
             For Each node As XmlNode In root.ChildNodes
-                If node.Name = "Share" And (node.InnerXml.Contains(("<CustomName>" + ShareName + "</CustomName>")) Or node.InnerXml.Contains(("<Symbol>" + ShareName + "</Symbol>"))) Then
-                    For Each subnode As XmlNode In node.ChildNodes
+                If node.Name = "Share" AndAlso (node.Attributes.ItemOf("CustomName").Value = ShareName Or node.Attributes.ItemOf("Symbol").Value = ShareName) Then
+                    For Each subnode As XmlNode In node.Attributes
                         Select Case subnode.Name
                             Case "Symbol"
                                 symbol = subnode.InnerText
@@ -152,8 +152,8 @@ Module modXML
             Next
         Else
             For Each node As XmlNode In root.ChildNodes
-                If node.Name = "Share" And node.InnerXml.Contains("<Symbol>" + ShareName + "</Symbol>") Then
-                    For Each subnode As XmlNode In node.ChildNodes
+                If node.Name = "Share" AndAlso node.Attributes.ItemOf("Symbol").Value = ShareName Then
+                    For Each subnode As XmlNode In node.Attributes
                         Select Case subnode.Name
                             Case "Symbol"
                                 symbol = subnode.InnerText
@@ -456,8 +456,8 @@ Module modXML
                 Select Case subnode.Attributes.ItemOf("Type").Value
                     Case "Buy"
                         Try
-                            Quality = Quality + Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value)
                             Sum = Sum + (Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value, provider) * Convert.ToDecimal(subnode.Attributes.ItemOf("Price").Value, provider))
+                            Quality = Quality + Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value)
                         Catch ex As Exception
                             MessageBoxEx.Show(ex.Message)
                         End Try
@@ -465,8 +465,8 @@ Module modXML
                         Try
                             ' A sell whose Quantity or Price cannot be parsed is skipped without
                             ' any message, unlike a buy.
-                            Quality = Quality - Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value)
                             Sum = Sum - (Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value, provider) * Convert.ToDecimal(subnode.Attributes.ItemOf("Price").Value, provider))
+                            Quality = Quality - Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value)
                         Catch ex As Exception
                         End Try
                 End Select

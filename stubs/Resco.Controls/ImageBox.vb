@@ -75,12 +75,12 @@ Namespace Resco.Controls.ImageBox
             End Set
         End Property
 
-        ' The scale of the picture; after Zoom.FitAlways it reads as the fitting scale (at most 2).
+        ' The scale of the picture; after Zoom.FitAlways it reads as the fitting scale.
         Public Property Zoom As Single
             Get
                 If _zoom >= 0 Then Return _zoom
                 If _turned Is Nothing OrElse Width <= 0 OrElse Height <= 0 Then Return 1
-                Return Math.Min(2.0F, Math.Min(CSng(Width) / _turned.Width, CSng(Height) / _turned.Height))
+                Return Math.Min(CSng(Width) / _turned.Width, CSng(Height) / _turned.Height)
             End Get
             Set(ByVal value As Single)
                 _zoom = If(value < 0, -1, value)

@@ -68,6 +68,10 @@ Public Class JobTests
                 Wait(Function() Not threadisRunning, "refresh")
                 Pump(200)
                 Assert.False(timerRefresh.Enabled)
+                M.Context10sec.PerformClick()
+                M.Context10sec.PerformClick()
+                Dim tick As Reflection.FieldInfo = GetType(Timer).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(x) x.FieldType Is GetType(EventHandler))
+                Assert.Equal(1, CType(tick.GetValue(timerRefresh), EventHandler).GetInvocationList().Count(Function(d) d.Target Is M))
             End Sub)
     End Sub
 
@@ -243,6 +247,14 @@ Public Class JobTests
                 M.ContextNotifications.PerformClick()
                 Assert.True(M.advListNotification.Visible)
                 Assert.Equal(1, M.advListNotification.DataRows.Count)
+                Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                Try
+                    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                    SetShares("YHOO:AlarmHigh=100", "YHOO:AlarmLow=15.5", "YHOO:OverallQuantity=10", "YHOO:AvgPrice=9.85", "YHOO:AlarmGainHigh=50.5", "YHOO:AlarmActive=True")
+                Finally
+                    Threading.Thread.CurrentThread.CurrentCulture = culture
+                End Try
+                Assert.Equal({"15.5/15.20", "50.5/53.50"}, Notification_Array.Cast(Of Row)().Select(Function(x) CDec(x(3)).ToString(Globalization.CultureInfo.InvariantCulture) & "/" & CDec(x(5)).ToString(Globalization.CultureInfo.InvariantCulture)).ToArray())
             End Sub)
     End Sub
 
@@ -274,6 +286,17 @@ Public Class JobTests
                 Dim shown As String = Answering(Sub() Tap(s.advListCharts, 4), "OK")
                 Assert.Contains(Lang("Charts_NotAvailable"), shown)
                 Assert.False(IsOpen(Of frmFullScreenPicture)())
+                RowButton("ZZZZ", "ChartsButton")
+                Answering(Sub() Tap(Open(Of frmChartsSelector)().advListCharts, 4), "OK")
+                RowButton("MSFT", "ChartsButton")
+                Tap(Open(Of frmChartsSelector)().advListCharts, 4)
+                Raise(Open(Of frmFullScreenPicture)().imgbuttonClose, "OnClick", EventArgs.Empty)
+                Using small As New Bitmap(40, 30)
+                    small.Save(png, Imaging.ImageFormat.Png)
+                End Using
+                Dim zoomed As New frmFullScreenPicture
+                zoomed.Show()
+                Assert.Equal(zoomed.trackBar.Maximum, zoomed.trackBar.Value)
             End Sub)
     End Sub
 
@@ -401,6 +424,10 @@ Public Class JobTests
                 Assert.True(var_InvertColors)
                 Assert.Equal(FormWindowState.Normal, M.WindowState)
                 Assert.False(IsOpen(Of frmOptions)())
+                XML_Options_Set("Language", "English.lang")
+                M.ContextOptions.PerformClick()
+                Open(Of frmOptions)().MenuItem1.PerformClick()
+                Assert.Equal("english.lang", XML_Options_Get("Language"))
             End Sub)
     End Sub
 
@@ -416,6 +443,10 @@ Public Class JobTests
                 Assert.True(f.imgButtonWarning.Visible)
                 Assert.False(f.imgButtonOK.Visible)
                 f.optBetaVersion.Checked = True
+                EditData("version.txt", "2.2.0,14,15.01.2026,2.3.0,15", "2.2.0,14,15.01.2026")
+                f.menuUpdateCheck.PerformClick()
+                Assert.Equal(" Build 0", f.itemVersionAvailable.Text)
+                Assert.Equal(Lang("Version_UpToDate"), f.itemUpdateResult.Text)
                 f.menuUpdateOK.PerformClick()
                 Assert.Equal("True", XML_Options_Get("BetaCheck"))
                 Assert.False(IsOpen(Of frmUpdate)())
