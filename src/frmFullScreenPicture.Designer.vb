@@ -1,11 +1,9 @@
 Imports Resco.Controls.ImageBox
 Imports Resco.Controls.SmartGrid
 Imports Resco.Controls
-Imports Resco.Controls.Advanced
 Imports Resco.Controls.DetailView
 Imports Resco.Controls.AdvancedList
 Imports Resco.Controls.OutlookControls
-Imports Resco.MessageBox
 
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _

@@ -3,11 +3,9 @@ Imports System.IO
 Imports Resco.Controls.ImageBox
 Imports Resco.Controls.SmartGrid
 Imports Resco.Controls
-Imports Resco.Controls.Advanced
 Imports Resco.Controls.DetailView
 Imports Resco.Controls.AdvancedList
 Imports Resco.Controls.OutlookControls
-Imports Resco.MessageBox
 
 Public Class frmFullScreenPicture
 

@@ -1,6 +1,5 @@
 Imports System.Math
 Imports System.Data.SqlTypes
-Imports EasyShares.Web_Support
 Imports Microsoft.WindowsCE.Forms
 
 Partial Public Class frmMain

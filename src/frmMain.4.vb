@@ -1,7 +1,5 @@
-Imports EasyShares.data
 Imports System.Drawing
 Imports Resco.Controls.AdvancedList
-Imports EasyShares.DBManager
 Imports System.ComponentModel
 
 

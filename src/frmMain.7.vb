@@ -1,6 +1,5 @@
 Imports System
 Imports Microsoft.VisualBasic
-Imports Resco.DetailView
 Imports System.Threading.Thread
 
 Imports System.Data
@@ -8,7 +7,6 @@ Imports System.Windows.Forms
 Imports Microsoft.WindowsCE.Forms
 Imports Resco.Controls.OutlookControls
 Imports Resco.Controls.AdvancedList
-Imports Resco.ImageBox
 Imports Resco.Controls.SmartGrid
 Imports Resco.Controls.MessageBox
 

@@ -1,7 +1,4 @@
-Imports Resco.Controls.DetailView.Layouts
-Imports Resco.Controls.CommonControls
 Imports Resco.Controls.DetailView
-Imports Resco.Controls.DetailView.Items
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmShareEdit
