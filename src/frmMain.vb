@@ -1,12 +1,18 @@
+Imports System.Math
+Imports System.Data.SqlTypes
+Imports Microsoft.WindowsCE.Forms
+
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     'Required by the Windows Form Designer
 
+#Region "Global Variables"
     Private TotalGain As Decimal = 0
     Private gain_percentage As Decimal = 0
     Private TotalActualValue As Decimal = 0
     Private TotalBuyingPrice As Decimal = 0
+#End Region
 
     Public Sub New()
         InitializeComponent()
