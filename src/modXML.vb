@@ -200,9 +200,9 @@ Module modXML
         Application.DoEvents()
 
         If gefunden = True Then
-            Return ("True")
+            Return "True"
         Else
-            Return ("False")
+            Return "False"
         End If
     End Function
 
@@ -389,8 +389,8 @@ Module modXML
             doc.Load(Application_AppDataPath() + "\" + Filename)
             Dim share As XmlNode = doc.SelectSingleNode("/Shares/Share[@Symbol='" + Symbol + "']")
 
-            Dim BuyIndex As XmlElement = doc.CreateElement("Index")
-            share.AppendChild(BuyIndex)
+            Dim TradeIndex As XmlElement = doc.CreateElement("Index")
+            share.AppendChild(TradeIndex)
 
             Dim attrType As XmlAttribute = doc.CreateAttribute("Type")
             ' Any Type other than "Buy" or "Sell" leaves the attribute empty, and
@@ -401,21 +401,21 @@ Module modXML
                 Case "Sell"
                     attrType.InnerText = "Sell"
             End Select
-            BuyIndex.SetAttributeNode(attrType)
+            TradeIndex.SetAttributeNode(attrType)
 
             Dim attrQuantity As XmlAttribute = doc.CreateAttribute("Quantity")
             attrQuantity.InnerText = Quantity
-            BuyIndex.SetAttributeNode(attrQuantity)
+            TradeIndex.SetAttributeNode(attrQuantity)
 
             Dim attrPrice As XmlAttribute = doc.CreateAttribute("Price")
             ' Price is parsed later with provider and Quantity as Int32, so both must already be
             ' in those formats.
             attrPrice.InnerText = Price
-            BuyIndex.SetAttributeNode(attrPrice)
+            TradeIndex.SetAttributeNode(attrPrice)
 
             Dim attrTradeDate As XmlAttribute = doc.CreateAttribute("Date")
             attrTradeDate.InnerText = TradeDate
-            BuyIndex.SetAttributeNode(attrTradeDate)
+            TradeIndex.SetAttributeNode(attrTradeDate)
 
             ' The index must be saved before recalculating, because XML_Recalculate_Overall loads
             ' the file again from disk.
@@ -439,16 +439,16 @@ Module modXML
             Dim doc As New XmlDocument
             doc.Load(Application_AppDataPath() + "\" + Filename)
             Dim share As XmlNode = doc.SelectSingleNode("/Shares/Share[@Symbol='" + Symbol + "']")
-            Dim indexup As String
-            Dim indexdo As Decimal
-            Dim Quality As Integer
+            Dim AvgPriceText As String
+            Dim AvgPrice As Decimal
+            Dim Quantity As Integer
             Dim Sum As Decimal
 
-            Quality = 0
+            Quantity = 0
             Sum = 0.0
             ' Buys add quantity times price and sells subtract quantity times their own sell
             ' price, so Sum is the net amount paid. Example: buy 10 at 5.00 and 10 at 7.00 gives
-            ' Quality 20, Sum 120 and average 6.00. Selling 5 at 8.00 then gives Quality 15, Sum
+            ' Quantity 20, Sum 120 and average 6.00. Selling 5 at 8.00 then gives Quantity 15, Sum
             ' 80 and average 5.33.
             For Each subnode As XmlNode In share.ChildNodes
                 ' Every child of the share must carry a Type attribute, otherwise .Value throws,
@@ -457,7 +457,7 @@ Module modXML
                     Case "Buy"
                         Try
                             Sum = Sum + (Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value, provider) * Convert.ToDecimal(subnode.Attributes.ItemOf("Price").Value, provider))
-                            Quality = Quality + Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value)
+                            Quantity = Quantity + Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value)
                         Catch ex As Exception
                             MessageBoxEx.Show(ex.Message)
                         End Try
@@ -466,38 +466,38 @@ Module modXML
                             ' A sell whose Quantity or Price cannot be parsed is skipped without
                             ' any message, unlike a buy.
                             Sum = Sum - (Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value, provider) * Convert.ToDecimal(subnode.Attributes.ItemOf("Price").Value, provider))
-                            Quality = Quality - Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value)
+                            Quantity = Quantity - Convert.ToInt32(subnode.Attributes.ItemOf("Quantity").Value)
                         Catch ex As Exception
                         End Try
                 End Select
             Next
 
-            indexup = ""
+            AvgPriceText = ""
             Try
                 ' Format rounds to two decimals and gives a string, which is converted back to
                 ' Decimal using the current culture. Replace then forces a dot, so AvgPrice is
-                ' always stored like "5.33", never "5,33". When Quality is 0, the Decimal division
-                ' throws and the Catch leaves indexup empty.
-                indexdo = Format(Sum / Quality, "0.00")
-                indexup = Replace(indexdo, ",", ".")
+                ' always stored like "5.33", never "5,33". When Quantity is 0, the Decimal division
+                ' throws and the Catch leaves AvgPriceText empty.
+                AvgPrice = Format(Sum / Quantity, "0.00")
+                AvgPriceText = Replace(AvgPrice, ",", ".")
             Catch
-                indexdo = 0.0
+                AvgPrice = 0.0
             End Try
 
             ' Once the net quantity reaches 0, every Index child is removed and both totals are
-            ' cleared, so the trade history of a fully sold share is not kept. A negative Quality
+            ' cleared, so the trade history of a fully sold share is not kept. A negative Quantity
             ' goes through the Else branch.
-            If Quality = 0 Then
+            If Quantity = 0 Then
                 While share.HasChildNodes
                     share.RemoveChild(share.LastChild)
                 End While
                 share.Attributes.ItemOf("AvgPrice").Value = ""
                 share.Attributes.ItemOf("OverallQuantity").Value = ""
             Else
-                share.Attributes.ItemOf("AvgPrice").Value = indexup
+                share.Attributes.ItemOf("AvgPrice").Value = AvgPriceText
                 ' The Integer is written as its plain digits, which XML_GetOverallQuantity reads
                 ' back.
-                share.Attributes.ItemOf("OverallQuantity").Value = Quality
+                share.Attributes.ItemOf("OverallQuantity").Value = Quantity
             End If
 
             doc.Save(Application_AppDataPath() + "\" + Filename)
@@ -536,9 +536,9 @@ Module modXML
                     If gefunden = False Then
                         ' Item becomes an attribute name, so it must be a valid XML name. This
                         ' edits the active list, whatever list was used to add the share.
-                        Dim NewNode As XmlAttribute = doc.CreateAttribute(Item)
-                        NewNode.InnerText = Value
-                        node.Attributes.Append(NewNode)
+                        Dim NewAttribute As XmlAttribute = doc.CreateAttribute(Item)
+                        NewAttribute.InnerText = Value
+                        node.Attributes.Append(NewAttribute)
                     End If
                 End If
             Next
@@ -567,11 +567,11 @@ Module modXML
                 gefunden = False
                 If node.Name = "Share" Then
                     'Hack for COMDIRECT to avoid identification problems between INDU and Dow Jones
-                    If UCase(Convert.ToString(node.Attributes.ItemOf("Symbol").Value)) = "INDU" Then
+                    If UCase(node.Attributes.ItemOf("Symbol").Value) = "INDU" Then
                         ' INDU is filled from the "^DJI" row, which uses the "^" layout, so only
                         ' attributes that every share has are written to it.
                         For intCounter = 0 To internetdata.Length - 1
-                            If UCase((internetdata((intCounter))(0))) = "^DJI" Then
+                            If UCase(internetdata(intCounter)(0)) = "^DJI" Then
                                 Counter = intCounter
                                 gefunden = True
                                 Exit For
@@ -583,7 +583,7 @@ Module modXML
                         For intCounter2 = 0 To internetdata.Length - 1
                             ' Symbols are matched without regard to case. Field 0 of each
                             ' internetdata row holds the symbol.
-                            If UCase((Convert.ToString(node.Attributes.ItemOf("Symbol").Value))).Equals(UCase(internetdata(intCounter2)(0))) Then
+                            If UCase(node.Attributes.ItemOf("Symbol").Value).Equals(UCase(internetdata(intCounter2)(0))) Then
                                 Counter = intCounter2
                                 gefunden = True
                                 Exit For
@@ -598,24 +598,24 @@ Module modXML
                             ' The row's own symbol picks the field layout. For "^" rows the fields
                             ' are 1 LastTrade, 2 Change, 3 PreviousClose, 4 Open, 5 DaysRange and
                             ' 6 YearRange. Other rows carry fields 1 to 10 as mapped below.
-                            If internetdata((Counter))(0).Contains("^") Then
-                                node.Attributes.ItemOf("LastTrade").Value = internetdata((Counter))(1)
-                                node.Attributes.ItemOf("PreviousClose").Value = internetdata((Counter))(3)
-                                node.Attributes.ItemOf("Open").Value = internetdata((Counter))(4)
-                                node.Attributes.ItemOf("DaysRange").Value = internetdata((Counter))(5)
-                                node.Attributes.ItemOf("YearRange").Value = internetdata((Counter))(6)
-                                node.Attributes.ItemOf("Change").Value = internetdata((Counter))(2)
+                            If internetdata(Counter)(0).Contains("^") Then
+                                node.Attributes.ItemOf("LastTrade").Value = internetdata(Counter)(1)
+                                node.Attributes.ItemOf("PreviousClose").Value = internetdata(Counter)(3)
+                                node.Attributes.ItemOf("Open").Value = internetdata(Counter)(4)
+                                node.Attributes.ItemOf("DaysRange").Value = internetdata(Counter)(5)
+                                node.Attributes.ItemOf("YearRange").Value = internetdata(Counter)(6)
+                                node.Attributes.ItemOf("Change").Value = internetdata(Counter)(2)
                             Else
-                                node.Attributes.ItemOf("LastTrade").Value = internetdata((Counter))(1)
-                                node.Attributes.ItemOf("PreviousClose").Value = internetdata((Counter))(2)
-                                node.Attributes.ItemOf("Open").Value = internetdata((Counter))(3)
-                                node.Attributes.ItemOf("Bid").Value = internetdata((Counter))(4)
-                                node.Attributes.ItemOf("Ask").Value = internetdata((Counter))(5)
-                                node.Attributes.ItemOf("DaysRange").Value = internetdata((Counter))(6)
-                                node.Attributes.ItemOf("YearRange").Value = internetdata((Counter))(7)
-                                node.Attributes.ItemOf("Volume").Value = internetdata((Counter))(8)
-                                node.Attributes.ItemOf("OneYearTarget").Value = internetdata((Counter))(9)
-                                node.Attributes.ItemOf("Change").Value = internetdata((Counter))(10)
+                                node.Attributes.ItemOf("LastTrade").Value = internetdata(Counter)(1)
+                                node.Attributes.ItemOf("PreviousClose").Value = internetdata(Counter)(2)
+                                node.Attributes.ItemOf("Open").Value = internetdata(Counter)(3)
+                                node.Attributes.ItemOf("Bid").Value = internetdata(Counter)(4)
+                                node.Attributes.ItemOf("Ask").Value = internetdata(Counter)(5)
+                                node.Attributes.ItemOf("DaysRange").Value = internetdata(Counter)(6)
+                                node.Attributes.ItemOf("YearRange").Value = internetdata(Counter)(7)
+                                node.Attributes.ItemOf("Volume").Value = internetdata(Counter)(8)
+                                node.Attributes.ItemOf("OneYearTarget").Value = internetdata(Counter)(9)
+                                node.Attributes.ItemOf("Change").Value = internetdata(Counter)(10)
                             End If
                         End If
                     End If
@@ -640,19 +640,18 @@ Module modXML
             Dim doc As New XmlDocument
             doc.Load(Application_AppDataPath() + "\" + Filename)
             Dim share As XmlNode = doc.SelectSingleNode("/Shares/Share[@Symbol='" + Symbol + "']")
-            Dim Quality As Integer = 0
-            Dim Sum As Decimal = 0.0
+            Dim Quantity As Integer = 0
 
             Try
                 ' An empty OverallQuantity, as set for a new or fully sold share, cannot convert
                 ' to Integer and yields 0. A missing share or file also ends in 0.
-                Quality = share.Attributes.ItemOf("OverallQuantity").Value
+                Quantity = share.Attributes.ItemOf("OverallQuantity").Value
             Catch Ex As Exception
-                Quality = 0
+                Quantity = 0
             End Try
 
             doc.Save(Application_AppDataPath() + "\" + Filename)
-            Return Quality
+            Return Quantity
         Catch Ex As Exception
             Return 0
         End Try
