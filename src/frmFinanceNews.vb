@@ -81,9 +81,7 @@ Public Class frmFinanceNews
 
             objRequest = WebRequest.Create(feedURL)
             objRequest.Credentials = CredentialCache.DefaultCredentials
-            objProxy = New WebProxy
-
-            objProxy = objRequest.Proxy()
+            objProxy = objRequest.Proxy
             objRequest.Proxy = objProxy
 
             ' The timeout is in milliseconds, so this is 10 seconds.

@@ -20,7 +20,7 @@ Partial Public Class frmMain
         RemoveHandler timerRefresh.Tick, AddressOf timerRefresh_Tick
         Select Case XML_Options_Get("UpdateInterval")
             Case "10sec"
-                PowerPolicyNotify(3, -1)
+                PowerPolicyNotify(PPN_UNATTENDEDMODE, -1)
                 timerRefresh.Interval = 10000
                 AddHandler timerRefresh.Tick, AddressOf timerRefresh_Tick
                 timerRefresh.Enabled = True
@@ -35,7 +35,7 @@ Partial Public Class frmMain
                 Context2hours.Checked = False
                 ContextManual.Checked = False
             Case "30sec"
-                PowerPolicyNotify(3, -1)
+                PowerPolicyNotify(PPN_UNATTENDEDMODE, -1)
                 timerRefresh.Interval = 30000
                 AddHandler timerRefresh.Tick, AddressOf timerRefresh_Tick
                 timerRefresh.Enabled = True
@@ -50,7 +50,7 @@ Partial Public Class frmMain
                 Context2hours.Checked = False
                 ContextManual.Checked = False
             Case "1min"
-                PowerPolicyNotify(3, -1)
+                PowerPolicyNotify(PPN_UNATTENDEDMODE, -1)
                 timerRefresh.Interval = 60000
                 AddHandler timerRefresh.Tick, AddressOf timerRefresh_Tick
                 timerRefresh.Enabled = True
@@ -65,7 +65,7 @@ Partial Public Class frmMain
                 Context2hours.Checked = False
                 ContextManual.Checked = False
             Case "5min"
-                PowerPolicyNotify(3, -1)
+                PowerPolicyNotify(PPN_UNATTENDEDMODE, -1)
                 timerRefresh.Interval = 300000
                 AddHandler timerRefresh.Tick, AddressOf timerRefresh_Tick
                 timerRefresh.Enabled = True
@@ -80,7 +80,7 @@ Partial Public Class frmMain
                 Context2hours.Checked = False
                 ContextManual.Checked = False
             Case "10min"
-                PowerPolicyNotify(3, -1)
+                PowerPolicyNotify(PPN_UNATTENDEDMODE, -1)
                 timerRefresh.Interval = 600000
                 AddHandler timerRefresh.Tick, AddressOf timerRefresh_Tick
                 timerRefresh.Enabled = True
@@ -95,7 +95,7 @@ Partial Public Class frmMain
                 Context2hours.Checked = False
                 ContextManual.Checked = False
             Case "30min"
-                PowerPolicyNotify(3, -1)
+                PowerPolicyNotify(PPN_UNATTENDEDMODE, -1)
                 timerRefresh.Interval = 1800000
                 AddHandler timerRefresh.Tick, AddressOf timerRefresh_Tick
                 timerRefresh.Enabled = True
@@ -110,7 +110,7 @@ Partial Public Class frmMain
                 Context2hours.Checked = False
                 ContextManual.Checked = False
             Case "1hour"
-                PowerPolicyNotify(3, -1)
+                PowerPolicyNotify(PPN_UNATTENDEDMODE, -1)
                 timerRefresh.Interval = 3600000
                 AddHandler timerRefresh.Tick, AddressOf timerRefresh_Tick
                 timerRefresh.Enabled = True
@@ -125,7 +125,7 @@ Partial Public Class frmMain
                 Context2hours.Checked = False
                 ContextManual.Checked = False
             Case "2hours"
-                PowerPolicyNotify(3, -1)
+                PowerPolicyNotify(PPN_UNATTENDEDMODE, -1)
                 timerRefresh.Interval = 7200000
                 AddHandler timerRefresh.Tick, AddressOf timerRefresh_Tick
                 timerRefresh.Enabled = True
@@ -142,7 +142,7 @@ Partial Public Class frmMain
             ' Manual turns the timer off, and the power call passes 0 where the timed cases pass
             ' -1.
             Case "manual"
-                PowerPolicyNotify(3, 0)
+                PowerPolicyNotify(PPN_UNATTENDEDMODE, 0)
                 timerRefresh.Enabled = False
 
                 ContextManual.Checked = True
@@ -332,7 +332,7 @@ Partial Public Class frmMain
             Show_Notifications = False
 
             Dim NothingState As String = Nothing
-            SetSystemPowerState(NothingState, 65536, 4096)
+            SetSystemPowerState(NothingState, POWER_STATE_ON, POWER_FORCE)
             notify.Visible = True
 
 

@@ -13,10 +13,10 @@ Module modApplication
     Public Const POWER_STATE_OFF As Integer = &H20000
     Public Const POWER_STATE_SUSPEND As Integer = &H200000 'suspend state
     Public Const POWER_FORCE As Integer = &H1000          'force suspend state/ ignore timeouts
-    Private Const SW_MINIMIZED = 6
+    Private Const SW_MINIMIZE = 6
 
     Public Declare Function SetSystemPowerState Lib "coredll.dll" Alias "SetSystemPowerState" (ByRef pwsSystemState As String, ByVal StateFlags As UInteger, ByVal Options As UInteger) As Object
-    Public Declare Function SetSystemPowerState Lib "coredll.dll" Alias "SetSystemPowerState" (<MarshalAs(UnmanagedType.LPWStr)> ByRef psState As String, ByVal StateFlage As Integer, ByVal Options As Integer) As Integer
+    Public Declare Function SetSystemPowerState Lib "coredll.dll" Alias "SetSystemPowerState" (<MarshalAs(UnmanagedType.LPWStr)> ByRef psState As String, ByVal StateFlags As Integer, ByVal Options As Integer) As Integer
     Private Declare Function ShowWindow Lib "coredll.dll" (ByVal hWnd As IntPtr, ByVal nCmdShow As Integer) As Integer
 
     Public var_Static_BETA As String = ""
@@ -77,7 +77,7 @@ Module modApplication
         timerRefresh.Enabled = False
         ' The timer is disabled with an interval of 100,000,000 ms (about 27.8 hours), so no
         ' refresh can fire while startup is still running.
-        timerRefresh.Interval() = 100000000
+        timerRefresh.Interval = 100000000
 
         'Options File erstellen
         Call Application_CreateOptionFile()
@@ -124,7 +124,7 @@ Module modApplication
 
     Sub Application_Suspend(ByVal TrueOrFalse As Boolean)
 
-        If TrueOrFalse = "True" Then
+        If TrueOrFalse Then
 
             timerRefresh.Enabled = False
 
@@ -157,7 +157,7 @@ Module modApplication
 
                 Select Case selected
                     Case 0 'Yes
-                        ShowWindow(frmMain.Handle, SW_MINIMIZED)
+                        ShowWindow(frmMain.Handle, SW_MINIMIZE)
                     Case 1 'No
                         System.Windows.Forms.Application.Exit()
                 End Select
@@ -340,7 +340,6 @@ Module modApplication
     ''' </summary>
     Sub Application_CheckDB()
 
-        Dim part1 As String = ""
         Dim di As New IO.DirectoryInfo(Application_AppDataPath())
         Dim aryFi As IO.FileInfo() = di.GetFiles("*.xml")
         Dim fi As IO.FileInfo
@@ -370,7 +369,6 @@ Module modApplication
     ''' </summary>
     Sub Application_CreateUserDB()
 
-        Dim part1 As String = ""
         Dim di As New IO.DirectoryInfo(Application_AppDataPath())
         Dim aryFi As IO.FileInfo() = di.GetFiles("*.xml")
         Dim fi As IO.FileInfo
@@ -544,8 +542,7 @@ Module modApplication
 
             ' Direkten Kontakt probieren
             Dim wRequest As System.Net.WebRequest = System.Net.WebRequest.Create(MyURL)
-            Dim myProxy2 As New System.Net.WebProxy()
-            myProxy2 = wRequest.Proxy
+            Dim myProxy2 As System.Net.WebProxy = wRequest.Proxy
             wRequest.Proxy = myProxy2
             Dim webresponse As System.Net.WebResponse = wRequest.GetResponse
             Dim l As Long = webresponse.ContentLength
@@ -553,8 +550,6 @@ Module modApplication
             ' Probieren kleiner 1kb
             If l < 1000 Then
                 Dim wRequestAlt As System.Net.WebRequest = System.Net.WebRequest.Create(MyProxyURL)
-                Dim myProxy3 As New System.Net.WebProxy()
-                myProxy3 = wRequestAlt.Proxy
                 wRequestAlt.Proxy = myProxy2
                 Dim WebResponseAlt As System.Net.WebResponse = wRequestAlt.GetResponse
                 l = WebResponseAlt.ContentLength

@@ -77,10 +77,9 @@ Module modFunctions
             Dim WebReq As WebRequest
             WebReq = WebRequest.Create("http://download.finance.yahoo.com/d/quotes.csv?f=sl1pobamwvnt8z4&e=.csv&s=" & Symbol)
             WebReq.Credentials = CredentialCache.DefaultCredentials
-            Dim myproxy As New System.Net.WebProxy
             ' If the default proxy is not a WebProxy, CType throws and the Catch returns "Error".
-            myproxy = CType(WebReq.Proxy, System.Net.WebProxy)
-            WebReq.Proxy = (myproxy)
+            Dim myproxy As System.Net.WebProxy = CType(WebReq.Proxy, System.Net.WebProxy)
+            WebReq.Proxy = myproxy
             WebReq.Timeout = 20000
             Dim WebResp As HttpWebResponse = CType(WebReq.GetResponse, HttpWebResponse)
             Dim WebStream As Stream = WebResp.GetResponseStream
@@ -104,9 +103,8 @@ Module modFunctions
             Dim WebReq As WebRequest
             WebReq = WebRequest.Create("http://update.stockupdates.example/v2/version.html")
             WebReq.Credentials = CredentialCache.DefaultCredentials
-            Dim myproxy As New System.Net.WebProxy
-            myproxy = CType(WebReq.Proxy, System.Net.WebProxy)
-            WebReq.Proxy = (myproxy)
+            Dim myproxy As System.Net.WebProxy = CType(WebReq.Proxy, System.Net.WebProxy)
+            WebReq.Proxy = myproxy
             Dim WebResp As HttpWebResponse = CType(WebReq.GetResponse, HttpWebResponse)
             Dim WebStream As Stream = WebResp.GetResponseStream
             Dim MyReader As New StreamReader(WebStream)
