@@ -292,7 +292,7 @@ Partial Public Class frmMain
 
             ' The last-refresh option key is the list name with every dot removed, so "Depot.xml"
             ' is read as "LastUpdate_Depotxml".
-            SetFooterText(XML_Language_GetString("LastRefresh", ""), XML_Options_Get("LastUpdate_" & Replace(ActiveList, ".", "", )), XML_Language_GetString("Gain_Total", ""), TotalGain & " (" & (Format(gain_percentage, "0.00")) & "%)")
+            SetFooterText(XML_Language_GetString("LastRefresh", ""), XML_Options_Get("LastUpdate_" & Replace(ActiveList, ".", "")), XML_Language_GetString("Gain_Total", ""), TotalGain & " (" & Format(gain_percentage, "0.00") & "%)")
             Dim Notifications As Integer = Notification_Array.Count
 
             If Notifications > 0 Then
@@ -582,8 +582,8 @@ Partial Public Class frmMain
 
     Private Sub ContextUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContextUpdate.Click
 
-        Dim formAbout As New frmUpdate
-        formAbout.Show()
+        Dim formUpdate As New frmUpdate
+        formUpdate.Show()
 
     End Sub
     Private Sub ContextInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContextInfo.Click
@@ -602,16 +602,16 @@ Partial Public Class frmMain
     ''' The suspend is not lifted here. Application_LoadDB lifts it after the next successful load.
     ''' </summary>
     Private Sub Application_Add_Share()
-        Dim formMain As New frmAddShare
+        Dim formAddShare As New frmAddShare
         Application_Suspend(True)
-        formMain.Show()
+        formAddShare.Show()
 
     End Sub
     Private Sub Application_Options_Show()
         Application_Suspend(True)
 
-        Dim formMain As New frmOptions
-        formMain.Show()
+        Dim formOptions As New frmOptions
+        formOptions.Show()
 
     End Sub
     Private Sub Application_Lists_Show()
@@ -653,7 +653,7 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
-    Private Sub itemClosedView_Clicked1(ByVal sender As Object, ByVal e As Resco.Controls.DetailView.ItemEventArgs) Handles itemClosedView.Clicked
+    Private Sub itemClosedView_Clicked(ByVal sender As Object, ByVal e As Resco.Controls.DetailView.ItemEventArgs) Handles itemClosedView.Clicked
         dviewMain.Visible = False
     End Sub
 

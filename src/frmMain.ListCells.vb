@@ -28,7 +28,6 @@ Partial Public Class frmMain
                     Try
                         e.Data = Convert.ToDecimal(e.Data, modApplication.provider)
                     Catch ex As Exception
-                        e.Data = e.Data
                     End Try
 
                 Else
@@ -44,7 +43,6 @@ Partial Public Class frmMain
                 Try
                     e.Data = Convert.ToDecimal(e.Data, modApplication.provider)
                 Catch ex As Exception
-                    e.Data = e.Data
                 End Try
 
             Case "PreviousCloseValue"
@@ -54,7 +52,6 @@ Partial Public Class frmMain
                         convert_to_comma = True
                     End If
                 Catch ex As Exception
-                    e.Data = e.Data
                 End Try
 
             Case "DaysRangeValue"
@@ -120,7 +117,6 @@ Partial Public Class frmMain
                     change = Math.Round((100 / Convert.ToDecimal(e.DataRow.Item("PreviousClose"), modApplication.provider)) * Convert.ToDecimal(e.DataRow.Item("LastTrade"), modApplication.provider) - 100, 2)
                     e.Data = e.Data & " (" & change & "%)"
                 Catch ex As Exception
-                    e.Data = e.Data
                 End Try
 
             Case "GainValue"
@@ -165,7 +161,6 @@ Partial Public Class frmMain
                     End Try
                     e.Data = CStr(gain) & " (" & Format(gain_percent, "0.00") & "%)"
                 Catch ex As Exception
-                    e.Data = e.Data
                 End Try
 
         End Select
@@ -257,19 +252,16 @@ Partial Public Class frmMain
         Try
             quantity_var = Convert.ToDecimal(e.DataRow.Item("OverallQuantity"), modApplication.provider)
         Catch ex As Exception
-            quantity_var = quantity_var + 0
         End Try
 
         Try
             last_trade_var = Convert.ToDecimal(e.DataRow.Item("LastTrade"), modApplication.provider)
         Catch ex As Exception
-            last_trade_var = last_trade_var + 0
         End Try
 
         Try
             price_var = Convert.ToDecimal(e.DataRow.Item("AvgPrice"), modApplication.provider)
         Catch ex As Exception
-            price_var = price_var + 0
         End Try
 
 
@@ -362,8 +354,6 @@ Partial Public Class frmMain
 
                 Try
 
-                    Dim check_for_gain_low As String = e.DataRow.Item("AlarmGainLow")
-
                     ' Compares the gain rounded to two places against the limit.
                     If gain < Convert.ToDecimal(e.DataRow.Item("AlarmGainLow"), modApplication.provider) Then
                         Dim Notification_Row As New Resco.Controls.AdvancedList.Row(6)
@@ -372,7 +362,7 @@ Partial Public Class frmMain
                         Notification_Row.Item(2) = string_AlarmGainLowLabel
                         Notification_Row.Item(3) = Convert.ToDecimal(e.DataRow.Item("AlarmGainLow"), modApplication.provider)
                         Notification_Row.Item(4) = string_Gain
-                        Notification_Row.Item(5) = Convert.ToDecimal(Convert.ToString(gain, modApplication.provider), modApplication.provider)
+                        Notification_Row.Item(5) = gain
                         modApplication.Notification_Array.Add(Notification_Row)
                     End If
 
@@ -388,7 +378,7 @@ Partial Public Class frmMain
                         Notification_Row.Item(2) = string_AlarmGainHighLabel
                         Notification_Row.Item(3) = Convert.ToDecimal(e.DataRow.Item("AlarmGainHigh"), modApplication.provider)
                         Notification_Row.Item(4) = string_Gain
-                        Notification_Row.Item(5) = Convert.ToDecimal(Convert.ToString(gain, modApplication.provider), modApplication.provider)
+                        Notification_Row.Item(5) = gain
 
                         modApplication.Notification_Array.Add(Notification_Row)
                     End If

@@ -1,6 +1,6 @@
 Public Class frmNotification
 
-    Private Sub frmNotification_Closing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
+    Private Sub frmNotification_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
         FormClose()
     End Sub
 
@@ -59,11 +59,11 @@ Public Class frmNotification
                 ' A value such as 12.5 shows as "12.50"; data that cannot be formatted is shown
                 ' unchanged.
                 Try : e.Data = Format(e.Data, "0.00")
-                Catch ex As Exception : e.Data = e.Data
+                Catch ex As Exception
                 End Try
             Case "itemThreshold"
                 Try : e.Data = Format(e.Data, "0.00")
-                Catch ex As Exception : e.Data = e.Data
+                Catch ex As Exception
                 End Try
         End Select
     End Sub
