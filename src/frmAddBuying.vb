@@ -41,8 +41,8 @@ Public Class frmAddBuying
 
             ' A sale may not exceed the current holding, e.g. holding 10 and selling 12 gives -2
             ' and is refused with 10 shown. Buying has no limit.
-            If XML_GetOverallQuantity(UCase(_passedSymbol.ToString), _passedList.ToString) - Convert.ToInt32(itemQuantity.Text) < 0 And itemSell.CheckState = CheckState.Checked Then
-                Resco.Controls.MessageBox.MessageBoxEx.Show(XML_Language_GetString("Share_SellError", "") & " " & XML_GetOverallQuantity(UCase(_passedSymbol.ToString), _passedList.ToString))
+            If XML_GetOverallQuantity(UCase(_passedSymbol), _passedList) - Convert.ToInt32(itemQuantity.Text) < 0 And itemSell.CheckState = CheckState.Checked Then
+                Resco.Controls.MessageBox.MessageBoxEx.Show(XML_Language_GetString("Share_SellError", "") & " " & XML_GetOverallQuantity(UCase(_passedSymbol), _passedList))
                 Exit Sub
             End If
 
@@ -65,9 +65,9 @@ Public Class frmAddBuying
                     If itemBuy.CheckState = CheckState.Checked Then
                         ' The price is stored with a point as decimal separator, so "12,50" is
                         ' saved as "12.50".
-                        XML_Add_Buying_Selling("Buy", UCase(_passedSymbol.ToString), itemQuantity.Text, Replace(itemPrice.Text, ",", "."), ItemDate.Text, _passedList.ToString)
+                        XML_Add_Buying_Selling("Buy", UCase(_passedSymbol), itemQuantity.Text, Replace(itemPrice.Text, ",", "."), ItemDate.Text, _passedList)
                     Else
-                        XML_Add_Buying_Selling("Sell", UCase(_passedSymbol.ToString), itemQuantity.Text, Replace(itemPrice.Text, ",", "."), ItemDate.Text, _passedList.ToString)
+                        XML_Add_Buying_Selling("Sell", UCase(_passedSymbol), itemQuantity.Text, Replace(itemPrice.Text, ",", "."), ItemDate.Text, _passedList)
                     End If
 
 
@@ -157,20 +157,20 @@ Public Class frmAddBuying
             ' A missing share node or quantity attribute leaves the stock and price label
             ' unchanged without any message.
             Try
-                Dim R_Na As String = node.Attributes("OverallQuantity").Value
+                Dim OverallQuantity As String = node.Attributes("OverallQuantity").Value
 
                 Try
                     ' Without a Currency attribute the price label gets no currency suffix.
-                    varCurrency = Convert.ToString(node.Attributes("Currency").Value)
+                    varCurrency = node.Attributes("Currency").Value
                 Catch Ex As Exception
                     varCurrency = ""
                 End Try
 
                 ' An empty quantity attribute is shown as a holding of 0.
-                If R_Na = "" Then
+                If OverallQuantity = "" Then
                     itemStock.Text = "0"
                 Else
-                    itemStock.Text = R_Na
+                    itemStock.Text = OverallQuantity
                 End If
 
                 If varCurrency <> "" Then
@@ -211,7 +211,7 @@ Public Class frmAddBuying
     ''' <summary>
     ''' Buy and sell exclude each other. Both can still be unchecked, which the Add handler rejects.
     ''' </summary>
-    Private Sub itemBuy_Changed1(ByVal sender As Object, ByVal e As Resco.Controls.DetailView.ItemEventArgs) Handles itemBuy.Changed
+    Private Sub itemBuy_Changed(ByVal sender As Object, ByVal e As Resco.Controls.DetailView.ItemEventArgs) Handles itemBuy.Changed
         If itemBuy.CheckState = CheckState.Checked Then
             itemSell.CheckState = CheckState.Unchecked
         End If

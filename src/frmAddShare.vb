@@ -110,22 +110,21 @@ Public Class frmAddShare
         itemList.Text = ""
 
         'fill listbox
-        Dim filz() As FileInfo
-        Dim li As New DirectoryInfo(Application_AppDataPath())
-        filz = li.GetFiles("*.xml")
+        Dim ListFiles() As FileInfo
+        Dim ListFolder As New DirectoryInfo(Application_AppDataPath())
+        ListFiles = ListFolder.GetFiles("*.xml")
 
-        Dim mi As FileInfo
+        Dim ListFile As FileInfo
         Dim ListCount As Integer
 
-        Dim List_Load As New List(Of String)
         ListCount = 0
         ' The counter tracks each file's position in the combo box, so it must rise once per added
         ' item. If no file name equals ActiveList, nothing is selected and OK asks for a list.
-        For Each mi In filz
+        For Each ListFile In ListFiles
 
-            itemList.Add(mi.Name)
+            itemList.Add(ListFile.Name)
 
-            If mi.Name = ActiveList Then
+            If ListFile.Name = ActiveList Then
                 itemList.SelectedIndex = ListCount
             End If
             ListCount = ListCount + 1
@@ -135,7 +134,7 @@ Public Class frmAddShare
     End Sub
 
 
-    Private Sub InputPanelAddShare_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles InputPanelAdd.EnabledChanged
+    Private Sub InputPanelAdd_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles InputPanelAdd.EnabledChanged
         Me.SuspendLayout()
 
         If InputPanelAdd.Enabled Then
@@ -168,11 +167,11 @@ Public Class frmAddShare
         Me.InputPanelAdd.Enabled = False
     End Sub
 
-    Private Sub itemGetName_Clicked1(ByVal sender As System.Object, ByVal e As Resco.Controls.DetailView.ItemEventArgs)
+    Private Sub itemGetName_Clicked(ByVal sender As System.Object, ByVal e As Resco.Controls.DetailView.ItemEventArgs)
         GetShareName()
     End Sub
 
-    Private Sub itemGetName_LabelClicked1(ByVal sender As System.Object, ByVal e As Resco.Controls.DetailView.ItemEventArgs)
+    Private Sub itemGetName_LabelClicked(ByVal sender As System.Object, ByVal e As Resco.Controls.DetailView.ItemEventArgs)
         GetShareName()
     End Sub
 
@@ -188,19 +187,19 @@ Public Class frmAddShare
         ' Lets the wait cursor paint before the web request blocks the UI thread.
         System.Windows.Forms.Application.DoEvents()
 
-        Dim tmp As String
-        tmp = GetWebRequest(itemSymbol.Text)
+        Dim Reply As String
+        Reply = GetWebRequest(itemSymbol.Text)
 
         'clean up string
-        tmp = Replace(tmp, """", "")
+        Reply = Replace(Reply, """", "")
 
         'parse the string
-        Dim S() As String
+        Dim Fields() As String
         ' Quotes are stripped first, so fields come out as bare text. The name is read from the
         ' tenth field, and a reply with fewer than ten fields throws on the next line.
-        S = tmp.Split(New Char() {","c})
+        Fields = Reply.Split(New Char() {","c})
 
-        itemCustomName.Text = S(9)
+        itemCustomName.Text = Fields(9)
 
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         System.Windows.Forms.Application.DoEvents()

@@ -140,28 +140,28 @@ Public Class frmAlarm
         ' field is written as "" to clear the stored limit.
         If ItemAlarmHigh.Text <> "" Then
             modXML.XML_Edit_Share(_passedSymbol, "AlarmHigh", _
-            Convert.ToString(Replace(ItemAlarmHigh.Text, ",", ".")))
+            Replace(ItemAlarmHigh.Text, ",", "."))
         Else
             modXML.XML_Edit_Share(_passedSymbol, "AlarmHigh", "")
         End If
 
         If itemAlarmLow.Text <> "" Then
             modXML.XML_Edit_Share(_passedSymbol, "AlarmLow", _
-            Convert.ToString(Replace(itemAlarmLow.Text, ",", ".")))
+            Replace(itemAlarmLow.Text, ",", "."))
         Else
             modXML.XML_Edit_Share(_passedSymbol, "AlarmLow", "")
         End If
 
         If itemGainHigh.Text <> "" Then
             modXML.XML_Edit_Share(_passedSymbol, "AlarmGainHigh", _
-             Convert.ToString(Replace(itemGainHigh.Text, ",", ".")))
+             Replace(itemGainHigh.Text, ",", "."))
         Else
             modXML.XML_Edit_Share(_passedSymbol, "AlarmGainHigh", "")
         End If
 
         If itemGainLow.Text <> "" Then
             modXML.XML_Edit_Share(_passedSymbol, "AlarmGainLow", _
-             Convert.ToString(Replace(itemGainLow.Text, ",", ".")))
+             Replace(itemGainLow.Text, ",", "."))
         Else
             modXML.XML_Edit_Share(_passedSymbol, "AlarmGainLow", "")
         End If

@@ -21,7 +21,7 @@ Public Class frmChartsSelector
 
     End Sub
 
-    Private Sub advListCharts_CellClick1(ByVal sender As Object, ByVal e As Resco.Controls.AdvancedList.CellEventArgs) Handles advListCharts.CellClick
+    Private Sub advListCharts_CellClick(ByVal sender As Object, ByVal e As Resco.Controls.AdvancedList.CellEventArgs) Handles advListCharts.CellClick
 
         ' Switch the tapped row to the silver template and its pressed icon, then yield and pause
         ' so this feedback is painted before the download blocks the thread.
@@ -31,7 +31,7 @@ Public Class frmChartsSelector
         Application.DoEvents()
         System.Threading.Thread.Sleep(200)
 
-        Dim strCurrentSymbol As String = "" : strCurrentSymbol = frmMain.advlistMain.SelectedRow("Symbol").ToString()
+        Dim strCurrentSymbol As String = frmMain.advlistMain.SelectedRow("Symbol").ToString()
 
         'Get Chart from Yahoo-----------------------------
         If strCurrentSymbol = "INDU" Then strCurrentSymbol = "^DJI"

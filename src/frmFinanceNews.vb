@@ -161,8 +161,6 @@ Public Class frmFinanceNews
         ' This lets the label paint before the blocking download.
         Application.DoEvents()
 
-        Dim OK As Boolean = False
-
         Dim result() As String
         Dim URLString As String = ""
         Dim i As Integer
@@ -189,28 +187,16 @@ Public Class frmFinanceNews
             result = DownloadFeed(URLString, feedTitle).Split(ControlChars.FormFeed)
 
             If result.Length > 0 And result(0) <> String.Empty Then
-                Dim parent As TreeNode = New TreeNode()
-                With parent
-                    .Text = feedTitle
-                    .Tag = URLString
-                End With
-
                 ' Because every item ends with a form feed, the split leaves one empty last
                 ' element, which stopping at Length - 2 skips.
                 For i = 0 To result.Length - 2
                     Dim detail() As String = result(i).Split(Chr(3))
-                    Dim news As TreeNode = New TreeNode()
-                    With news
-                        .Text = detail(0) ' Title
-                        .Tag = detail(1)  ' News
-                    End With
-
                     Dim itemRow As Resco.Controls.AdvancedList.Row
                     ' Column order title, description, pubDate, link must match the Notification
                     ' cells and the index 3 read in advListNews_CellClick.
                     itemRow = New Resco.Controls.AdvancedList.Row(4)
-                    itemRow(0) = news.Text
-                    itemRow(1) = news.Tag
+                    itemRow(0) = detail(0) ' Title
+                    itemRow(1) = detail(1) ' News
                     itemRow(2) = detail(2)
                     itemRow(3) = detail(3)
                     NewsArray.Add(itemRow)
@@ -224,11 +210,8 @@ Public Class frmFinanceNews
                     advListNews.DataRows(j).SelectedTemplateIndex = 1
                 Next
 
-                OK = True
-
                 Me.labDownloading.Visible = False
             Else
-                OK = False
                 Me.labDownloading.Text = XML_Language_GetString("News_NotAvailable", "")
                 Me.labDownloading.Visible = True
                 Application.DoEvents()
@@ -236,7 +219,6 @@ Public Class frmFinanceNews
         Catch ex As Exception
             MsgBox(ex.ToString)
             labDownloading.Visible = False
-            OK = False
         Finally
             Cursor.Current = Cursors.Default
             Application.DoEvents()
@@ -263,7 +245,7 @@ Public Class frmFinanceNews
         End If
     End Sub
 
-    Private Sub mnuNews_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuNews.Click
+    Private Sub mnuNews_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuNews.Click
         FormClose()
     End Sub
 

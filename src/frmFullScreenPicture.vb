@@ -16,7 +16,7 @@ Public Class frmFullScreenPicture
     ''' handler both keep it equal to picboxFullScreen.Rotation, so a button press continues from
     ''' the last sensor turn.
     ''' </summary>
-    Private objRotationDegrees As Integer
+    Private RotationDegrees As Integer
 
 #End Region
 
@@ -65,13 +65,13 @@ Public Class frmFullScreenPicture
 
         ' Wrap from 270 to 0 so the value stays one of the four cases below. Any other value would
         ' match no case and leave the rotation unchanged.
-        If objRotationDegrees = 270 Then
-            objRotationDegrees = 0
+        If RotationDegrees = 270 Then
+            RotationDegrees = 0
         Else
-            objRotationDegrees += 90
+            RotationDegrees += 90
         End If
 
-        Select Case objRotationDegrees
+        Select Case RotationDegrees
 
             Case 0
                 picboxFullScreen.Rotation = Resco.Controls.ImageBox.Rotation.__0deg
@@ -89,13 +89,13 @@ Public Class frmFullScreenPicture
     Private Sub imgbuttonRotateLeft_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles imgbuttonRotateLeft.Click
 
         ' Wrap from 0 to 270, mirroring the right-turn handler.
-        If objRotationDegrees = 0 Then
-            objRotationDegrees = 270
+        If RotationDegrees = 0 Then
+            RotationDegrees = 270
         Else
-            objRotationDegrees -= 90
+            RotationDegrees -= 90
         End If
 
-        Select Case objRotationDegrees
+        Select Case RotationDegrees
 
             Case 0
                 picboxFullScreen.Rotation = Resco.Controls.ImageBox.Rotation.__0deg
@@ -113,7 +113,7 @@ Public Class frmFullScreenPicture
 
 #Region "Click Events"
 
-    Private Sub imgbuttonClose_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles imgbuttonClose.Click
+    Private Sub imgbuttonClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles imgbuttonClose.Click
 
         Try
             ' A failed delete is ignored so the form still closes. The next Load reads the same
@@ -132,14 +132,14 @@ Public Class frmFullScreenPicture
 #Region "HTC Orientation Events"
 
 
-    Private Sub advListOrientation_HTCOrientationChanged1(ByVal sender As Object, ByVal e As System.EventArgs) Handles advListOrientation.HTCOrientationChanged
+    Private Sub advListOrientation_HTCOrientationChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles advListOrientation.HTCOrientationChanged
 
         Select Case advListOrientation.HTCScreenOrientation
 
             Case Resco.Controls.AdvancedList.HTCScreenOrientation.ChargingSideUp
                 Try
                     picboxFullScreen.Rotation = Resco.Controls.ImageBox.Rotation._90deg
-                    objRotationDegrees = 90
+                    RotationDegrees = 90
                 Catch ex As Exception
 
                 End Try
@@ -147,7 +147,7 @@ Public Class frmFullScreenPicture
             Case Resco.Controls.AdvancedList.HTCScreenOrientation.ChargingSideDown
                 Try
                     picboxFullScreen.Rotation = Resco.Controls.ImageBox.Rotation._270deg
-                    objRotationDegrees = 270
+                    RotationDegrees = 270
                 Catch ex As Exception
 
                 End Try
@@ -155,7 +155,7 @@ Public Class frmFullScreenPicture
             Case Resco.Controls.AdvancedList.HTCScreenOrientation.Landscape
                 Try
                     picboxFullScreen.Rotation = Resco.Controls.ImageBox.Rotation.__0deg
-                    objRotationDegrees = 0
+                    RotationDegrees = 0
                 Catch ex As Exception
 
                 End Try
@@ -163,7 +163,7 @@ Public Class frmFullScreenPicture
             Case Resco.Controls.AdvancedList.HTCScreenOrientation.LandscapeFlipped
                 Try
                     picboxFullScreen.Rotation = Resco.Controls.ImageBox.Rotation._180deg
-                    objRotationDegrees = 180
+                    RotationDegrees = 180
                 Catch ex As Exception
 
                 End Try

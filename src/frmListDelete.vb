@@ -57,24 +57,18 @@ Public Class frmListDelete
 
         ' List all files
         Dim mCurrentFolder As DirectoryInfo
-        Dim mFolders As FileInfo()
-        Dim mFolderCurrent As FileInfo
-        Dim mItem As Integer
-        Dim mFolderList As List(Of String)
+        Dim mFiles As FileInfo()
+        Dim mFileCurrent As FileInfo
 
         mCurrentFolder = New DirectoryInfo(Application_AppDataPath)
         ' Only .xml files directly in the app data folder are offered; with none, the list stays
         ' empty and Delete stays disabled.
-        mFolders = mCurrentFolder.GetFiles("*.xml")
-
-        ' Create a new List
-        mFolderList = New List(Of String)
-        mItem = 0
+        mFiles = mCurrentFolder.GetFiles("*.xml")
 
         ' Loop through 
-        For Each mFolderCurrent In mFolders
+        For Each mFileCurrent In mFiles
             ' Add each entry to the list
-            itemListToDelete.Add(mFolderCurrent.Name)
+            itemListToDelete.Add(mFileCurrent.Name)
         Next
     End Sub
 

@@ -22,8 +22,8 @@ Partial Class frmOptions
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmOptions))
         Me.mainMenu1 = New System.Windows.Forms.MainMenu()
-        Me.MenuItem1 = New System.Windows.Forms.MenuItem()
-        Me.MenuItem2 = New System.Windows.Forms.MenuItem()
+        Me.menuOptionsSave = New System.Windows.Forms.MenuItem()
+        Me.menuOptionsCancel = New System.Windows.Forms.MenuItem()
         Me.detailViewTitle = New Resco.Controls.DetailView.DetailView()
         Me.itemTitle = New Resco.Controls.DetailView.ItemTextBox()
         Me.itemEmpty_1 = New Resco.Controls.DetailView.ItemTextBox()
@@ -43,16 +43,16 @@ Partial Class frmOptions
         '
         'mainMenu1
         '
-        Me.mainMenu1.MenuItems.Add(Me.MenuItem1)
-        Me.mainMenu1.MenuItems.Add(Me.MenuItem2)
+        Me.mainMenu1.MenuItems.Add(Me.menuOptionsSave)
+        Me.mainMenu1.MenuItems.Add(Me.menuOptionsCancel)
         '
-        'MenuItem1
+        'menuOptionsSave
         '
-        Me.MenuItem1.Text = "Speichern"
+        Me.menuOptionsSave.Text = "Speichern"
         '
-        'MenuItem2
+        'menuOptionsCancel
         '
-        Me.MenuItem2.Text = "Abbrechen"
+        Me.menuOptionsCancel.Text = "Abbrechen"
         '
         'detailViewTitle
         '
@@ -219,8 +219,8 @@ Partial Class frmOptions
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents menuOptionsSave As System.Windows.Forms.MenuItem
+    Friend WithEvents menuOptionsCancel As System.Windows.Forms.MenuItem
     Friend WithEvents detailViewTitle As Resco.Controls.DetailView.DetailView
     Friend WithEvents itemTitle As Resco.Controls.DetailView.ItemTextBox
     Friend WithEvents itemEmpty_1 As Resco.Controls.DetailView.ItemTextBox

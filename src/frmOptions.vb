@@ -3,13 +3,12 @@ Imports System.Xml
 Imports Resco.Controls.DetailView
 Imports Resco.Controls.OutlookControls
 Public Class frmOptions
-    Dim tmp_lang = ""
 
-    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+    Private Sub menuOptionsCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuOptionsCancel.Click
         Me.Dispose()
     End Sub
 
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+    Private Sub menuOptionsSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuOptionsSave.Click
         'Writes the Main-Options XML
 
         If Not File.Exists(var_Application_Fullpath_Options) Then
@@ -61,8 +60,8 @@ Public Class frmOptions
     Private Sub frmOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         itemTitle.Text = XML_Language_GetString("Options", "")
-        MenuItem1.Text = XML_Language_GetString("Save", "")
-        MenuItem2.Text = XML_Language_GetString("Cancel", "")
+        menuOptionsSave.Text = XML_Language_GetString("Save", "")
+        menuOptionsCancel.Text = XML_Language_GetString("Cancel", "")
 
         itemAutoUpdate.Text = XML_Language_GetString("Refresh_OnStartUp", "")
         itemLanguage.Label = XML_Language_GetString("Language", "")
@@ -101,23 +100,22 @@ Public Class frmOptions
         Dim langDir As New DirectoryInfo(Application_InstallationPath() & "\languages")
         langFiles = langDir.GetFiles("*.lang")
 
-        Dim tmpLang As FileInfo
-        Dim tmpInt As Integer
+        Dim langFile As FileInfo
+        Dim langIndex As Integer
 
-        Dim arrLanguages As New List(Of String)
-        tmpInt = 0
-        For Each tmpLang In langFiles
+        langIndex = 0
+        For Each langFile In langFiles
             ' The full file name, extension included, is what gets stored as Language and compared
             ' below.
-            itemLanguage.Add(tmpLang.Name)
+            itemLanguage.Add(langFile.Name)
 
-            If XML_Options_Get("Language") = tmpLang.Name OrElse tmpInt = 0 Then
-                ' tmpInt is the index of the item just added, e.g. the third file gets index 2, so
+            If XML_Options_Get("Language") = langFile.Name OrElse langIndex = 0 Then
+                ' langIndex is the index of the item just added, e.g. the third file gets index 2, so
                 ' this must follow Add. The first file stays selected when no file matches.
-                itemLanguage.SelectedIndex = tmpInt
+                itemLanguage.SelectedIndex = langIndex
             End If
 
-            tmpInt = tmpInt + 1
+            langIndex = langIndex + 1
         Next
 
         ' A language file is selected above whenever the folder holds one.

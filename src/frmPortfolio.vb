@@ -98,13 +98,13 @@ Public Class frmPortfolio
             End Try
 
             Try
-                itemPricePayed.Text = Convert.ToDecimal(Convert.ToDecimal(xNode.Attributes("OverallQuantity").Value, provider) * Convert.ToDecimal(xNode.Attributes("AvgPrice").Value, provider))
+                itemPricePayed.Text = Convert.ToDecimal(xNode.Attributes("OverallQuantity").Value, provider) * Convert.ToDecimal(xNode.Attributes("AvgPrice").Value, provider)
             Catch ex As Exception
                 itemPricePayed.Text = ""
             End Try
 
             Try
-                itemValuePortfolio.Text = Math.Round(Convert.ToDecimal(Convert.ToDecimal(xNode.Attributes("OverallQuantity").Value, provider) * Convert.ToDecimal(xNode.Attributes("LastTrade").Value, provider)), 2)
+                itemValuePortfolio.Text = Math.Round(Convert.ToDecimal(xNode.Attributes("OverallQuantity").Value, provider) * Convert.ToDecimal(xNode.Attributes("LastTrade").Value, provider), 2)
             Catch ex As Exception
                 itemValuePortfolio.Text = ""
             End Try
@@ -116,9 +116,9 @@ Public Class frmPortfolio
                 ' the icon cell empty.
                 Select Case ChildNode.Attributes("Type").Value
                     Case "Buy"
-                        row(0) = CInt(0)
+                        row(0) = 0
                     Case "Sell"
-                        row(0) = CInt(1)
+                        row(0) = 1
                 End Select
 
                 Try

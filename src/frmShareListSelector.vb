@@ -39,8 +39,6 @@ Public Class frmShareListSelector
         Dim fis As FileInfo() = d.GetFiles("*.xml")
         Dim fi As FileInfo
 
-        Dim listOfNames As New List(Of String)
-
         For Each fi In fis
             i_Row = New Resco.Controls.AdvancedList.Row(1)
             i_Row(0) = fi.Name

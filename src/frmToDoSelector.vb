@@ -21,7 +21,7 @@ Public Class frmToDoSelector
         ' Alpha-Blending OnPaintBackground-Bug umgehen 
     End Sub
 
-    Private Sub advlistPopUp_CellClick1(ByVal sender As Object, ByVal e As Resco.Controls.AdvancedList.CellEventArgs) Handles advlistPopUp.CellClick
+    Private Sub advlistPopUp_CellClick(ByVal sender As Object, ByVal e As Resco.Controls.AdvancedList.CellEventArgs) Handles advlistPopUp.CellClick
         Application_Suspend(True)
         advlistPopUp.DataRows(e.RowIndex).TemplateIndex = 1
         ' The pressed-state icons sit ten places after the normal ones in ImageListToDo (20
@@ -178,7 +178,7 @@ Public Class frmToDoSelector
         Dim rowDetail As Resco.Controls.AdvancedList.Row
         Dim Entries As New ArrayList()
         ' The ten rows are built in a fixed order. Cell 0 is the icon index and cell 1 is the
-        ' caption. The order must match the cases in advlistPopUp_CellClick1 and the first ten
+        ' caption. The order must match the cases in advlistPopUp_CellClick and the first ten
         ' images.
         For iCount As Integer = 0 To 9
             rowDetail = New Resco.Controls.AdvancedList.Row(2)

@@ -418,7 +418,7 @@ Public Class JobTests
                 Assert.Contains(Lang("Option_Invert_Colors_Help"), Answering(Sub() Click(f.itemInvertColors), "OK"))
                 Assert.Contains(Lang("Gain_Statusbar_Help"), Answering(Sub() Click(f.itemGainStatusbar), "OK"))
                 Click(f.itemFullscreen)
-                f.MenuItem1.PerformClick()
+                f.menuOptionsSave.PerformClick()
                 Assert.Equal({"True", "True", "True", "False", "english.lang"}, {"AutoUpdate", "Invert_Colors", "ShowGain", "Fullscreen", "Language"}.Select(Function(o) CStr(XML_Options_Get(o))).ToArray())
                 Assert.Equal(15, M.advlistMain.FooterRow.TemplateIndex)
                 Assert.True(var_InvertColors)
@@ -426,7 +426,7 @@ Public Class JobTests
                 Assert.False(IsOpen(Of frmOptions)())
                 XML_Options_Set("Language", "English.lang")
                 M.ContextOptions.PerformClick()
-                Open(Of frmOptions)().MenuItem1.PerformClick()
+                Open(Of frmOptions)().menuOptionsSave.PerformClick()
                 Assert.Equal("english.lang", XML_Options_Get("Language"))
             End Sub)
     End Sub
