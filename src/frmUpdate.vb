@@ -1,7 +1,5 @@
 Public Class frmUpdate
 
-       Private DownloadURL As String
-
     Private Sub frmUpdate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
            Me.Text = Application_Name()
 
@@ -27,7 +25,7 @@ Public Class frmUpdate
        End Sub
 
        Private Sub menuUpdateCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuUpdateCheck.Click
-           Dim V As String
+           Dim Reply As String
            Dim Index1 As Integer = Nothing
            Dim Index2 As Integer = Nothing
 
@@ -36,10 +34,10 @@ Public Class frmUpdate
            ' This lets the search text and wait cursor paint before the blocking fetch.
            Application.DoEvents()
 
-           V = GetVersionNumber_v2()
+           Reply = GetVersionNumber_v2()
 
-           Index1 = InStr(V, "String:", CompareMethod.Text)
-           Index2 = InStr(Index1 + 1, V, "</p>", CompareMethod.Text)
+           Index1 = InStr(Reply, "String:", CompareMethod.Text)
+           Index2 = InStr(Index1 + 1, Reply, "</p>", CompareMethod.Text)
 
            ' "</p>" is looked for after the marker. InStr returns 0 when a marker is missing, and
            ' Nothing for an Integer is also 0.
@@ -50,12 +48,12 @@ Public Class frmUpdate
                ' InStr is 1-based and "String:" is 7 characters, so the 0-based start lands one
                ' character past the colon and the text runs up to "</p>". For "<p>String: X</p>",
                ' Index1 = 4 and Index2 = 13, giving start 11 and length 1, which is "X".
-               V = V.Substring(Index1 + 7, Index2 - 1 - (Index1 + 7))
+               Reply = Reply.Substring(Index1 + 7, Index2 - 1 - (Index1 + 7))
 
                ' Download results
                Dim Splitter As Char() = New [Char](0) {","}
                ' Field order is stable version, stable build, date, beta version and beta build.
-               Dim VersionString() = V.Split(Splitter)
+               Dim VersionString() = Reply.Split(Splitter)
 
                Dim VersionInstalled As Decimal = Nothing
                Dim VersionStable As Decimal = Nothing

@@ -591,8 +591,8 @@ Module modApplication
             Cursor.Current = Cursors.Default
             Application.DoEvents()
 
-            Dim oForm2 As New frmFullScreenPicture
-            oForm2.Show()
+            Dim formPicture As New frmFullScreenPicture
+            formPicture.Show()
             Application.DoEvents()
 
         Catch ex As Exception

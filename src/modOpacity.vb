@@ -30,8 +30,8 @@ Module modOpacity
 
                 ' Both device contexts must be released, and the image one before Using disposes
                 ' imgGx.
-                Dim Grap As IntPtr = gx.GetHdc()
-                Dim ImgGrap As IntPtr = imgGx.GetHdc()
+                Dim gxHdc As IntPtr = gx.GetHdc()
+                Dim imgHdc As IntPtr = imgGx.GetHdc()
 
                 Dim blendFunc As New BlendFunction
 
@@ -41,11 +41,11 @@ Module modOpacity
                 blendFunc.SourceConstantAlpha = transp
                 blendFunc.AlphaFormat = AlphaFormat.AC_SRC_ALPHA
 
-                AlphaBlendCE(Grap, x, y, image.Width, image.Height, _
-                    ImgGrap, 0, 0, image.Width, image.Height, blendFunc)
+                AlphaBlendCE(gxHdc, x, y, image.Width, image.Height, _
+                    imgHdc, 0, 0, image.Width, image.Height, blendFunc)
 
-                gx.ReleaseHdc(Grap)
-                imgGx.ReleaseHdc(ImgGrap)
+                gx.ReleaseHdc(gxHdc)
+                imgGx.ReleaseHdc(imgHdc)
 
             End Using
 
