@@ -574,8 +574,8 @@ Partial Public Class frmMain
         ' Show returns without waiting, so the suspend is lifted as soon as the form opens.
         Application_Suspend(True)
 
-        Dim formSelector As New frmListCreate
-        formSelector.Show()
+        Dim formListCreate As New frmListCreate
+        formListCreate.Show()
 
         Application_Suspend(False)
     End Sub

@@ -123,39 +123,39 @@ Partial Public Class frmMain
                 Try
                     Dim gain As Decimal = 0
                     Dim gain_percent As Decimal = 0
-                    Dim op_var As Decimal = 0
-                    Dim lt_var As Decimal = 0
-                    Dim ap_var As Decimal = 0
+                    Dim quantity_var As Decimal = 0
+                    Dim last_trade_var As Decimal = 0
+                    Dim price_var As Decimal = 0
 
                     Try
-                        op_var = Convert.ToDecimal(e.DataRow.Item("OverallQuantity"), modApplication.provider)
+                        quantity_var = Convert.ToDecimal(e.DataRow.Item("OverallQuantity"), modApplication.provider)
                     Catch ex As Exception
                         ' Falls back to the current culture when the parse with
                         ' modApplication.provider fails; if this also fails, the outer Catch
                         ' leaves the cell text unchanged.
-                        op_var = CDec(e.DataRow.Item("OverallQuantity"))
+                        quantity_var = CDec(e.DataRow.Item("OverallQuantity"))
                     End Try
 
                     Try
-                        lt_var = Convert.ToDecimal(e.DataRow.Item("LastTrade"), modApplication.provider)
+                        last_trade_var = Convert.ToDecimal(e.DataRow.Item("LastTrade"), modApplication.provider)
                     Catch ex As Exception
-                        lt_var = CDec(e.DataRow.Item("LastTrade"))
+                        last_trade_var = CDec(e.DataRow.Item("LastTrade"))
                     End Try
 
                     Try
-                        ap_var = Convert.ToDecimal(e.DataRow.Item("AvgPrice"), modApplication.provider)
+                        price_var = Convert.ToDecimal(e.DataRow.Item("AvgPrice"), modApplication.provider)
                     Catch ex As Exception
-                        ap_var = CDec(e.DataRow.Item("AvgPrice"))
+                        price_var = CDec(e.DataRow.Item("AvgPrice"))
                     End Try
 
                     ' Gain in money, e.g. 10 * 25 - 10 * 20 = 50.00.
-                    gain = Math.Round(op_var * lt_var - op_var * ap_var, 2)
+                    gain = Math.Round(quantity_var * last_trade_var - quantity_var * price_var, 2)
 
                     Try
                         ' Gain relative to cost, e.g. 10 shares bought at 20 and now at 25 give
                         ' 100 / 200 * 250 - 100 = 25.00. A zero cost throws here, so the percent
                         ' stays 0 and shows as "0.00%".
-                        gain_percent = Math.Round(100 / (op_var * ap_var) * (op_var * lt_var) - 100, 2)
+                        gain_percent = Math.Round(100 / (quantity_var * price_var) * (quantity_var * last_trade_var) - 100, 2)
                     Catch ex As Exception
 
                     End Try

@@ -72,11 +72,11 @@ Partial Public Class frmMain
                 dviewMain.Visible = True
             Case "BuyButton"
                 Application_Suspend(True)
-                Dim Buying2 As New frmAddBuying()
-                Buying2.PassedList = ActiveList
+                Dim formBuying As New frmAddBuying()
+                formBuying.PassedList = ActiveList
                 ' Needs a selected row that has a Symbol cell.
-                Buying2.PassedSymbol = advlistMain.SelectedRow("Symbol").ToString
-                Buying2.Show()
+                formBuying.PassedSymbol = advlistMain.SelectedRow("Symbol").ToString
+                formBuying.Show()
             Case "ChartsButton"
                 Application_ListCharts_Show()
             Case "MoreButton"
