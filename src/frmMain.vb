@@ -5,8 +5,6 @@ Imports Microsoft.WindowsCE.Forms
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
 #Region "Global Variables"
     Private TotalGain As Decimal = 0
     Private gain_percentage As Decimal = 0
